@@ -1,0 +1,98 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test rig for both parts: a fresh working directory holding the board stand-in on COM7, and the
+''' part's Form1 shown there as the program shows it. MsgBoxes and file dialogs are answered by
+''' the rig, the way a user clicks them.
+''' </summary>
+Public NotInheritable Class Rig
+    Implements IDisposable
+
+    Public ReadOnly Form As Form1
+    ''' <summary>The text of each MsgBox answered so far.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>The file name typed into the next file dialog.</summary>
+    Public DialogFile As String
+    Public ReadOnly Dir As String
+    Private ReadOnly oldDir As String = Environment.CurrentDirectory
+    Private ReadOnly answerer As New Timer With {.Interval = 50}
+
+    ''' <summary>board: the stand-in's options, or Nothing for no board at all.</summary>
+    Public Sub New(Optional board As String = "--board teensy", Optional connect As Boolean = True)
+        Dir = Path.Combine(Path.GetTempPath(), "actrl-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Dir)
+        Environment.CurrentDirectory = Dir
+        If board IsNot Nothing Then StartBoard(board)
+        AddHandler answerer.Tick, AddressOf AnswerDialogs
+        answerer.Start()
+        Form = New Form1()
+        Form.Show()
+        Application.DoEvents()
+        If connect Then Click(Form.BTN000)
+    End Sub
+
+    Public Shared ReadOnly Property Root As String
+        Get
+            Dim d As String = AppDomain.CurrentDomain.BaseDirectory
+            While Not Directory.Exists(Path.Combine(d, "stubs"))
+                d = Path.GetDirectoryName(d.TrimEnd(Path.DirectorySeparatorChar))
+            End While
+            Return d
+        End Get
+    End Property
+
+    Private Sub StartBoard(options As String)
+        Dim psi As New ProcessStartInfo("bash", """" & Path.Combine(Root, "stubs", "board", "start.sh") & """ --port COM7 --part " & TestPart & " " & options) With {
+            .UseShellExecute = False, .WorkingDirectory = Dir}
+        Using p As Process = Process.Start(psi)
+            p.WaitForExit()
+        End Using
+    End Sub
+
+    ''' <summary>Clicks a button as a user does: its tab is brought to the front first.</summary>
+    Public Shared Sub Click(b As Button)
+        ShowTab(b)
+        b.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Public Shared Sub ShowTab(c As Control)
+        Dim p As Control = c.Parent
+        While p IsNot Nothing
+            If TypeOf p Is TabPage Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
+            p = p.Parent
+        End While
+    End Sub
+
+    ''' <summary>Types the text into the box and presses Enter.</summary>
+    Public Shared Sub Enter(box As TextBox, text As String)
+        ShowTab(box)
+        box.Text = text
+        Dim onKeyPress As MethodInfo = GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance)
+        onKeyPress.Invoke(box, {New KeyPressEventArgs(ChrW(Keys.Return))})
+        Application.DoEvents()
+    End Sub
+
+    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            Dim kind As String = f.GetType().Name
+            If kind.Contains("MessageBox") Then
+                Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Messages.Add(CStr(text.GetValue(f)))
+                f.DialogResult = DialogResult.OK
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        answerer.Stop()
+        Form.Close()
+        Form.Dispose()
+        Dim pidFile As String = Path.Combine(Dir, "COM7.pid")
+        If File.Exists(pidFile) Then Process.Start("kill", File.ReadAllText(pidFile).Trim()).WaitForExit()
+        Environment.CurrentDirectory = oldDir
+    End Sub
+End Class
