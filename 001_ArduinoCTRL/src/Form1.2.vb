@@ -181,7 +181,7 @@ Partial Public Class Form1
             Me.DGV_GPO_00.Columns.RemoveAt(0)
         End While
     End Sub
-    Private Sub BTN000_Click(sender As Object, e As EventArgs)
+    Private Sub BTN000_Click(sender As Object, e As EventArgs) Handles BTN000.Click
         Me.BTN000.Enabled = False
 
         If Me.BTN000.Text = "Start" Then
@@ -407,19 +407,19 @@ Partial Public Class Form1
         Next
         Byte2Bin_GPIO &= ALIGN_DIGIT(toInt(0), 4) & " " & ALIGN_DIGIT(toInt(1), 4)
     End Function
-    Private Sub TB_I2C_00_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TB_I2C_00_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TB_I2C_00.KeyPress
         If e.KeyChar = ChrW(Keys.Return) AndAlso (TB_I2C_00.Text <> "") Then
             e.Handled = True
             Call I2C_Main(Me.TB_I2C_00.Text, Me.TB_I2C_01)
             e.KeyChar = Chr(0)
         End If
     End Sub
-    Private Sub TB_I2C_02_DragEnter(sender As Object, e As DragEventArgs)
+    Private Sub TB_I2C_02_DragEnter(sender As Object, e As DragEventArgs) Handles TB_I2C_02.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then                             '--- File Drop to the Msg Box
             e.Effect = DragDropEffects.Copy
         End If
     End Sub
-    Private Sub TB_I2C_02_DragDrop(sender As Object, e As DragEventArgs)
+    Private Sub TB_I2C_02_DragDrop(sender As Object, e As DragEventArgs) Handles TB_I2C_02.DragDrop
         ' Only the first dropped file is loaded.
         Dim file_name As String = e.Data.GetData(DataFormats.FileDrop)(0)
         Dim sr = New StreamReader(file_name)                                            '--- Open File
@@ -427,14 +427,14 @@ Partial Public Class Form1
         Me.TB_I2C_02.Text = sr.ReadToEnd()                                              '--- Read File
         sr.Close()                                                                      '--- Close File
     End Sub
-    Private Sub BTN_I2C_xx_Click(sender As Object, e As EventArgs)
+    Private Sub BTN_I2C_xx_Click(sender As Object, e As EventArgs) Handles BTN_I2C_00.Click, BTN_I2C_01.Click, BTN_I2C_02.Click, BTN_I2C_03.Click
         ' Characters 8 and 9 of names such as BTN_I2C_02 give the index of the text box to clear.
         ' The name must be at least 10 characters long.
         Dim btnNum As Integer = CInt(CType(sender, Button).Name.Substring(8, 2))
 
         i2cTB(btnNum).Clear()
     End Sub
-    Private Sub BTN_I2C_04_Click(sender As Object, e As EventArgs)
+    Private Sub BTN_I2C_04_Click(sender As Object, e As EventArgs) Handles BTN_I2C_04.Click
         Dim i As Integer
         Dim command As String = ""
         Dim help As String = ""
@@ -479,7 +479,7 @@ Partial Public Class Form1
             trgBTN.Text = "HIGH"
         End If
     End Sub
-    Private Sub TB_GPO_00_TextChanged(sender As Object, e As KeyPressEventArgs)
+    Private Sub TB_GPO_00_TextChanged(sender As Object, e As KeyPressEventArgs) Handles TB_GPO_00.KeyPress
         If e.KeyChar = ChrW(Keys.Return) AndAlso (TB_GPO_00.Text <> "") Then
             e.Handled = True
             e.KeyChar = Chr(0)
@@ -567,7 +567,7 @@ Partial Public Class Form1
         End If
 
     End Function
-    Private Sub DGV_GPO_00_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DGV_GPO_00_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV_GPO_00.CellValueChanged
         If mask_event = 0 Then
             ' Visible columns minus the Item column equals the number of pattern bytes.
             Dim max_column As Integer = (Me.DGV_GPO_00.Columns.GetColumnCount(DataGridViewElementStates.Visible)) - 1
@@ -618,7 +618,7 @@ Partial Public Class Form1
             Call DGV_GPO_00_Update()                                                    '----> Display the string in DGV
         End If
     End Sub
-    Private Sub BTN_GPO_00_Click(sender As Object, e As EventArgs)
+    Private Sub BTN_GPO_00_Click(sender As Object, e As EventArgs) Handles BTN_GPO_00.Click
         Me.NUD_GPO_00.Value = 1
         Me.TB_GPO_00.Text = "00 00 00"
         Call DGV_GPO_00_Update()

@@ -3,7 +3,7 @@ Partial Public Class Form1
 
     'Windows フォーム デザイナで必要です。
 
-    Private Sub BTN_GPO_01_Click(sender As Object, e As EventArgs)
+    Private Sub BTN_GPO_01_Click(sender As Object, e As EventArgs) Handles BTN_GPO_01.Click
 
         Dim i As Integer
         ' The GPIO buttons stay disabled until the exchange returns, so no second request can
@@ -102,7 +102,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub BTN_SPI_00_Click(sender As Object, e As EventArgs)
+    Private Sub BTN_SPI_00_Click(sender As Object, e As EventArgs) Handles BTN_SPI_00.Click, BTN_SPI_01.Click
 
         ' Characters 8 and 9 of the button name give the text box index. For example "BTN_SPI_01"
         ' gives 1.
@@ -111,7 +111,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TB_SPI_00_TextChanged(sender As Object, e As KeyPressEventArgs)
+    Private Sub TB_SPI_00_TextChanged(sender As Object, e As KeyPressEventArgs) Handles TB_SPI_00.KeyPress
 
         If e.KeyChar = ChrW(Keys.Enter) Then
 

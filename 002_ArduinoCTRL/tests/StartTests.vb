@@ -29,3 +29,35 @@ Public Class StartTests
         End Using
     End Sub
 End Class
+
+Public Class StartFailureTests
+    <Fact>
+    Public Sub ArduinoFillsSpiListFromItsOwnClock()
+        Using rig As New Rig("--board arduino")
+            Assert.Equal("Arduino (Sketch: 11)", rig.Form.StatusLabel.Text)
+            Assert.Equal("8000kHz", rig.Form.SpiSecondOption.Items(0))
+            Assert.Equal("16", rig.Form.L_CLK_00.Text)
+            Assert.Equal("5.0", rig.Form.TB_GPI_00.Text)
+            Assert.False(rig.Form.BTN_LOG_00.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TooOldSketchLeavesTabsDisabled()
+        Using rig As New Rig("--board arduino --rev 10")
+            Assert.Equal({"Sketck Rev:11 or later is necessary"}, rig.Messages)
+            Assert.Equal("Arduino", rig.Form.StatusLabel.Text)
+            Assert.Equal(Color.Red, rig.Form.StatusLabel.ForeColor)
+            Assert.False(rig.Form.TB_I2C_00.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NoPortFoundLeavesTabsDisabled()
+        Using rig As New Rig(Nothing)
+            Assert.Equal("Arduino", rig.Form.StatusLabel.Text)
+            Assert.Equal(Color.Red, rig.Form.StatusLabel.ForeColor)
+            Assert.False(rig.Form.TB_I2C_00.Enabled)
+        End Using
+    End Sub
+End Class
