@@ -177,7 +177,7 @@ Partial Public Class Form1
     Private Sub INIT_DGV()
         ' Removing the last column also empties the rows, so the rows added below start again at
         ' index 0.
-        While Me.DGV_GPO_00.Columns.GetColumnCount(DataGridViewElementStates.Visible) > 0
+        While Me.DGV_GPO_00.Columns.Count > 0
             Me.DGV_GPO_00.Columns.RemoveAt(0)
         End While
     End Sub
@@ -569,8 +569,8 @@ Partial Public Class Form1
     End Function
     Private Sub DGV_GPO_00_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV_GPO_00.CellValueChanged
         If mask_event = 0 Then
-            ' Visible columns minus the Item column equals the number of pattern bytes.
-            Dim max_column As Integer = (Me.DGV_GPO_00.Columns.GetColumnCount(DataGridViewElementStates.Visible)) - 1
+            ' Columns minus the Item column equals the number of pattern bytes.
+            Dim max_column As Integer = (Me.DGV_GPO_00.Columns.Count) - 1
             Dim gpox_byte(max_column - 1) As Byte
             Dim dgx_pos As String
             Dim dgx_str As String = ""

@@ -187,8 +187,8 @@ Partial Public Class Form1
 
     Private Sub INIT_DGV()
         ' Clear DGV
-        While GpoTable.Columns.GetColumnCount(DataGridViewElementStates.Visible) > 0
-            ' Only visible columns are counted, so the loop ends once none is left.
+        While GpoTable.Columns.Count > 0
+            ' Every column is removed, so the loop ends once none is left.
             GpoTable.Columns.RemoveAt(0)
         End While
     End Sub
@@ -813,8 +813,8 @@ Next_Move:
         If mask_event = 0 Then
 
             ' DGV has one Item column plus one column per byte
-            BYTE_LENGTH = GpoTable.Columns.GetColumnCount(DataGridViewElementStates.Visible) - 1
-            ' One column is Item, so the byte count is the visible columns minus one.
+            BYTE_LENGTH = GpoTable.Columns.Count - 1
+            ' One column is Item, so the byte count is the columns minus one.
             ReDim byte_out(BYTE_LENGTH - 1)
 
             ' Collect change from GpoTable Cell

@@ -70,9 +70,20 @@ Public NotInheritable Class Rig
     Public Shared Sub Enter(box As TextBox, text As String)
         ShowTab(box)
         box.Text = text
-        Dim onKeyPress As MethodInfo = GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance)
-        onKeyPress.Invoke(box, {New KeyPressEventArgs(ChrW(Keys.Return))})
+        Raise(box, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Return)))
+    End Sub
+
+    ''' <summary>Raises a control's event through its On... method, as Windows Forms does.</summary>
+    Public Shared Sub Raise(c As Control, onEvent As String, e As EventArgs)
+        c.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>Drops a file on the control.</summary>
+    Public Shared Sub DropFile(c As Control, file As String)
+        Dim data As New DataObject(DataFormats.FileDrop, New String() {file})
+        Raise(c, "OnDragEnter", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None))
+        Raise(c, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
     End Sub
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
