@@ -3,6 +3,82 @@ Partial Public Class Form1
 
     'Windows フォーム デザイナで必要です。
 
+    Private Sub BTN_GPO_Dxx_Click(sender As Object, e As EventArgs) Handles BTN_GPO_D00.Click, BTN_GPO_D01.Click, BTN_GPO_D02.Click, BTN_GPO_D03.Click, BTN_GPO_D04.Click, BTN_GPO_D05.Click
+
+        ' D6 and D7 do not toggle while they are inputs.
+        If CType(sender, Button).Text = "Input" Then Return
+        Turn_BTN(CType(sender, Button))
+        GPIO_Update()
+
+    End Sub
+
+    Private Sub CB_GPIO_xx_CheckedChanged(sender As Object, e As EventArgs) Handles CB_GPIO_00.CheckedChanged, CB_GPIO_01.CheckedChanged, CB_GPIO_02.CheckedChanged, CB_GPIO_03.CheckedChanged
+
+        Dim i As Integer
+        ' The Output boxes turn the D6 and D7 buttons between Input and LOW.
+        For i = 0 To 1
+            If gpioCB2(i).Checked = False Then
+                gpodBTN(4 + i).Text = "Input"
+            ElseIf gpodBTN(4 + i).Text = "Input" Then
+                gpodBTN(4 + i).Text = "LOW"
+            End If
+        Next
+        GPIO_Update()
+
+    End Sub
+
+    Private Sub GPIO_Update()
+
+        Dim i As Integer
+        Dim gpio_byte As Byte = 0
+
+        ' Laid out as the GPIO_Multi grid reads it: bits 7 and 6 flag D7 and D6 as outputs, and
+        ' bits 5 to 0 hold the levels of D7 to D2, an input's Pull-up box standing in for its level.
+        For i = 0 To 5
+            If gpodBTN(i).Text = "HIGH" OrElse (gpodBTN(i).Text = "Input" AndAlso gpioCB1(i - 4).Checked) Then
+                gpio_byte += 2 ^ i
+            End If
+        Next
+        For i = 0 To 1
+            If gpioCB2(i).Checked Then gpio_byte += 2 ^ (6 + i)
+        Next
+
+        Dim RT_ARD() As Byte = GPIO(0, New Byte() {gpio_byte})
+
+        If RT_ARD(0) = RC_PASS_GPIO Then
+            For i = 0 To 5
+                If CK_BIT(RT_ARD(1), i) = 1 Then
+                    gpiBTN(i).Text = "HIGH"
+                Else
+                    gpiBTN(i).Text = "LOW"
+                End If
+            Next
+            ' A1 comes before A0 in the reply, each high byte first.
+            gpiBTN(6).Text = RT_ARD(4) * 256 + RT_ARD(5)
+            gpiBTN(7).Text = RT_ARD(2) * 256 + RT_ARD(3)
+            GPI_Voltage()
+        Else
+            MsgBox(GET_ERR_MSG(RT_ARD(0)))
+        End If
+
+    End Sub
+
+    Private Sub GPI_Voltage()
+
+        ' The voltages are recomputed only while the reference box holds a number.
+        If TB_GPI_00.Text <> "" AndAlso CK_NUM(TB_GPI_00.Text) Then
+            For i As Integer = 0 To 1
+                gpiBTN(8 + i).Text = (CDbl(gpiBTN(6 + i).Text) * CDbl(TB_GPI_00.Text) / 1023).ToString("F2")
+            Next
+        End If
+
+    End Sub
+
+    Private Sub TB_GPI_00_TextChanged(sender As Object, e As EventArgs) Handles TB_GPI_00.TextChanged
+        ' The designer sets the box before Load has built gpiBTN; mask_event is 1 until then.
+        If mask_event = 0 Then GPI_Voltage()
+    End Sub
+
     Private Sub BTN_GPO_01_Click(sender As Object, e As EventArgs) Handles BTN_GPO_01.Click
 
         Dim i As Integer

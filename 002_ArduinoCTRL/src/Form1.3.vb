@@ -7,6 +7,75 @@ Partial Public Class Form1
 
     'Windows フォーム デザイナーで必要です。
 
+    Private Sub BTN_GPO_Dxx_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_GPO_D00.Click, BTN_GPO_D01.Click, BTN_GPO_D02.Click, BTN_GPO_D03.Click, BTN_GPO_D04.Click, BTN_GPO_D05.Click
+        ' D6 and D7 do not toggle while they are inputs.
+        If (CType(sender, Button).Text = "Input") Then Return
+        Turn_BTN(CType(sender, Button))
+        Call GPIO_Update()
+    End Sub
+
+    Private Sub CB_GPIO_xx_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_GPIO_00.CheckedChanged, CB_GPIO_01.CheckedChanged, CB_GPIO_02.CheckedChanged, CB_GPIO_03.CheckedChanged
+        Dim ix As Integer
+
+        ' The Output boxes turn the D6 and D7 buttons between Input and LOW.
+        For ix = 0 To 1
+            If (gpioCB2(ix).Checked = False) Then
+                gpodBTN(4 + ix).Text = "Input"
+            ElseIf (gpodBTN(4 + ix).Text = "Input") Then
+                gpodBTN(4 + ix).Text = "LOW"
+            End If
+        Next
+        Call GPIO_Update()
+    End Sub
+
+    Private Sub GPIO_Update()
+        Dim KK(0) As Byte
+        Dim res() As Byte
+        Dim ix As Integer
+
+        ' Laid out as the GPIO_Multi grid reads it: bits 7 and 6 flag D7 and D6 as outputs, and
+        ' bits 5 to 0 hold the levels of D7 to D2, an input's Pull-up box standing in for its level.
+        For ix = 0 To 5
+            If (gpodBTN(ix).Text = "HIGH" OrElse (gpodBTN(ix).Text = "Input" AndAlso gpioCB1(ix - 4).Checked)) Then
+                KK(0) = KK(0) + 2 ^ ix
+            End If
+        Next
+        For ix = 0 To 1
+            If (gpioCB2(ix).Checked = True) Then KK(0) = KK(0) + 2 ^ (6 + ix)
+        Next
+
+        res = I2C_Main(arduin.GPIO(0, KK), I2cOutput)
+        If (res(0) = RC_PASS_GPIO) Then
+            For ix = 0 To 5
+                If (general.CK_BIT(res(1), ix) = 1) Then
+                    gpiBTN(ix).Text = "HIGH"
+                Else
+                    gpiBTN(ix).Text = "LOW"
+                End If
+            Next
+            ' A1 comes before A0 in the reply, each high byte first.
+            gpiBTN(6).Text = CDbl(res(4)) * 256 + CDbl(res(5))
+            gpiBTN(7).Text = CDbl(res(2)) * 256 + CDbl(res(3))
+            Call GPI_Voltage()
+        Else
+            MsgBox(arduin.GET_ERR_MSG(res(0)))
+        End If
+    End Sub
+
+    Private Sub GPI_Voltage()
+        ' The voltages are recomputed only while the reference box holds a number.
+        If (TB_GPI_00.Text <> "" AndAlso CK_NUM(TB_GPI_00.Text)) Then
+            For ix As Integer = 0 To 1
+                gpiBTN(8 + ix).Text = (CDbl(gpiBTN(6 + ix).Text) * CDbl(TB_GPI_00.Text) / 1023).ToString("F2")
+            Next
+        End If
+    End Sub
+
+    Private Sub TB_GPI_00_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB_GPI_00.TextChanged
+        ' The designer sets the box before Load has built gpiBTN; mask_event is 1 until then.
+        If (Me.mask_event = 0) Then Call GPI_Voltage()
+    End Sub
+
 
     Private Sub BTN_GPO_01_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_GPO_01.Click
         Dim ix As Integer
