@@ -86,6 +86,12 @@ Public NotInheritable Class Rig
         Raise(c, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
     End Sub
 
+    ''' <summary>Clicks a link. Mono cannot shell-execute a web address here, so the exception
+    ''' that Process.Start throws, if any, is handed back to show that it was asked.</summary>
+    Public Shared Function OpenLink(link As LinkLabel) As Exception
+        Return Record.Exception(Sub() Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0))))
+    End Function
+
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             Dim kind As String = f.GetType().Name

@@ -126,7 +126,7 @@ Module Board
                     logEntries.Clear()
                     logClock.Restart()
                     logging = True
-                    LogLevels()
+                    logEntries.Add((ReadPins() >> 2) And 15)
                     res.AddRange({0, 0})
                 Else
                     logging = False

@@ -17,7 +17,7 @@ done
 [ -f "$here/bin/Debug/net48/board.exe" ] || dotnet build -v q "$here/board.vbproj" >/dev/null
 if [ -n "$port" ]; then
   rm -f "$port"
-  setsid socat "PTY,link=$port,raw,echo=0" "EXEC:mono $here/bin/Debug/net48/board.exe ${opts[*]}" </dev/null >/dev/null 2>&1 &
+  setsid socat "PTY,link=$port,raw,echo=0" "EXEC:mono $here/bin/Debug/net48/board.exe ${opts[*]//,/\\,}" </dev/null >/dev/null 2>&1 &
   echo $! > "$port.pid"
   for _ in $(seq 100); do [ -e "$port" ] && break; sleep 0.05; done
 fi
