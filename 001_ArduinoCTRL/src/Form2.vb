@@ -316,7 +316,8 @@ Public Class Form2
                                 GoTo ExitHere
                             End If
                         Next
-                        uintTIME(cntDATA) = temp1(0)
+                        ' The file holds microseconds; uintTIME counts quarter microseconds.
+                        uintTIME(cntDATA) = CDbl(temp1(0)) * 4
                         buffer = 0
                         For cnt = 1 To 4
                             If temp1(cnt) > 0 Then

@@ -100,6 +100,13 @@ Public NotInheritable Class Rig
                 Messages.Add(CStr(text.GetValue(f)))
                 f.DialogResult = DialogResult.OK
                 f.Close()
+            ElseIf kind = "DialogForm" AndAlso DialogFile IsNot Nothing Then
+                ' A file dialog: the file name is typed and Open/Save clicked.
+                Dim owner As Object = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
+                CType(field("fileNameComboBox"), ComboBox).Text = DialogFile
+                DialogFile = Nothing
+                CType(field("openSaveButton"), Button).PerformClick()
             End If
         Next
     End Sub
