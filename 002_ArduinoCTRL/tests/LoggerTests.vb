@@ -5,7 +5,9 @@ Public Class LoggerTests
     ''' <summary>The logger window as Form1's Logger tab opens it.</summary>
     Public Shared Function OpenLogger(f As Form1) As Form2
         Rig.Click(f.BTN_LOG_00)
-        Return Application.OpenForms.OfType(Of Form2)().Single()
+        Dim logger As Form2 = CType(GetType(Form1).GetField("lgFORM", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Form2)
+        Assert.True(logger.Visible)
+        Return logger
     End Function
 
     Private Shared Function CsvRows(file As String) As String()
@@ -84,7 +86,7 @@ Public Class LoggerTests
             Assert.Equal({"Not Log file."}, rig.Messages)
             Assert.Equal(before, Points(logger.CT_LOG_00))
 
-            Using fresh As New Rig(Nothing, connect:=False)
+            Using fresh As New Rig()
                 Dim other As Form2 = OpenLogger(fresh.Form)
                 fresh.DialogFile = Path.Combine(rig.Dir, "saved.csv")
                 Rig.Click(other.BTN_LOG_03)
