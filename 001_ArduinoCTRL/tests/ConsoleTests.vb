@@ -8,7 +8,7 @@ Public Class ConsoleTests
             Rig.Enter(f.TB_I2C_00, "w 51 00 01")
             Rig.Enter(f.TB_I2C_00, "x 00")
             Assert.Equal({"> w 50 00 12 34", "Succeeded.", "> r 50 00 02", "12 34 ", "> w 51 00 01", "I2C NACK", "> x 00", "Syntax error.", ""},
-                         f.TB_I2C_01.Text.Split({vbCrLf}, StringSplitOptions.None))
+                         Rig.Lines(f.TB_I2C_01))
             f.TB_I2C_02.Text = "w 50 00 01"
             f.TB_I2C_03.Text = "out"
             For Each b As Button In {f.BTN_I2C_00, f.BTN_I2C_01, f.BTN_I2C_02, f.BTN_I2C_03}
@@ -27,7 +27,7 @@ Public Class ConsoleTests
             Assert.Equal(File.ReadAllText("script.txt"), f.TB_I2C_02.Text)
             Rig.Click(f.BTN_I2C_04)
             Assert.Equal({"> w 50 10 AB + CD", "Succeeded.", "> r 50 10 02", "AB CD ", ""},
-                         f.TB_I2C_03.Text.Split({vbCrLf}, StringSplitOptions.None))
+                         Rig.Lines(f.TB_I2C_03))
             Assert.True(f.BTN_I2C_04.Enabled)
         End Using
     End Sub

@@ -1,10 +1,6 @@
 Imports System.Text.RegularExpressions
 
 Public Class JobsTests
-    Private Shared Function Lines(box As TextBox) As String()
-        Return box.Text.Split({vbCrLf}, StringSplitOptions.None)
-    End Function
-
     <Fact>
     Public Sub ConsoleCommandsOfEveryModePrintTheirAnswers()
         Using rig As New Rig()
@@ -12,7 +8,7 @@ Public Class JobsTests
             For Each cmd As String In {"g 00 01 05", "s 00 12 34", "p 01 05", "c 01 40 00 50", "u 00 41 42 02", "cfg 01", "debug 01 02 AA", "delay 10", "l 01 01", "g 00 01 10", "l 00 00"}
                 Rig.Enter(f.TB_I2C_00, cmd)
             Next
-            Dim out As String() = Lines(f.TB_I2C_01)
+            Dim out As String() = Rig.Lines(f.TB_I2C_01)
             Assert.Equal({"> g 00 01 05", "D7 D6 D5 D4 D3 D2 A1 A0", "0 0 0 1 0 1 0000 1023",
                           "> s 00 12 34", "12 34 ", "> p 01 05", "GPO pattern output starts.", "> c 01 40 00 50", "Clock starts.",
                           "> u 00 41 42 02", "41 42 ", "> cfg 01", "Succeeded.", "> debug 01 02 AA", "AA 91 ", "> delay 10",
@@ -36,7 +32,7 @@ Public Class JobsTests
             f.TB_I2C2_01.Text = "20"
             f.NUD_I2C2_00.Value = 2
             Rig.Click(f.BTN_I2C2_00)
-            Assert.Equal({"> w 50 20 AA BB", "Succeeded.", "> r 50 20 02", "AA BB ", ""}, Lines(f.TB_I2C2_02))
+            Assert.Equal({"> w 50 20 AA BB", "Succeeded.", "> r 50 20 02", "AA BB ", ""}, Rig.Lines(f.TB_I2C2_02))
             Rig.Click(f.BTN_I2C2_01)
             Assert.Equal("", f.TB_I2C2_02.Text)
         End Using
@@ -70,7 +66,7 @@ Public Class JobsTests
             Rig.Enter(f.TB_UART_00, "41 42 43")
             f.NUD_UART_00.Value = 0
             Rig.Enter(f.TB_UART_00, "44")
-            Assert.Equal({"41 42 ", "Succeeded", ""}, Lines(f.TB_UART_01))
+            Assert.Equal({"41 42 ", "Succeeded", ""}, Rig.Lines(f.TB_UART_01))
             Rig.Click(f.BTN_UART_00)
             Rig.Click(f.BTN_UART_01)
             Assert.Equal("", f.TB_UART_00.Text & f.TB_UART_01.Text)

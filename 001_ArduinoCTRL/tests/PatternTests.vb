@@ -1,16 +1,12 @@
 Public Class PatternTests
-    Private Shared Function Column(f As Form1, col As Integer, rows As IEnumerable(Of Integer)) As String()
-        Return rows.Select(Function(r) CStr(f.DGV_GPO_00.Rows(r).Cells(col).Value)).ToArray()
-    End Function
-
     <Fact>
     Public Sub PatternTextAndBitGridFollowEachOther()
         Using rig As New Rig()
             Dim f As Form1 = rig.Form
             Rig.Enter(f.TB_GPO_00, "05 a0")
             Assert.Equal("05 A0", f.TB_GPO_00.Text)
-            Assert.Equal({"05", "Z", "Z", "0", "1", "0", "1"}, Column(f, 1, Enumerable.Range(0, 7)))
-            Assert.Equal({"A0", "1", "Z", "0", "0", "0", "0"}, Column(f, 2, Enumerable.Range(0, 7)))
+            Assert.Equal({"05", "Z", "Z", "0", "1", "0", "1"}, Rig.Column(f.DGV_GPO_00, 1, Enumerable.Range(0, 7)))
+            Assert.Equal({"A0", "1", "Z", "0", "0", "0", "0"}, Rig.Column(f.DGV_GPO_00, 2, Enumerable.Range(0, 7)))
             f.DGV_GPO_00.Rows(1).Cells(1).Value = "1"
             Assert.Equal("A5 A0", f.TB_GPO_00.Text)
             f.DGV_GPO_00.Rows(2).Cells(2).Value = "P"
@@ -29,8 +25,8 @@ Public Class PatternTests
             f.NUD_GPO_00.Value = 100
             Rig.Click(f.BTN_GPO_01)
             Assert.Empty(rig.Messages)
-            Assert.Equal({"0", "0", "0", "1", "0", "1", "0", "1023"}, Column(f, 1, Enumerable.Range(8, 8)))
-            Assert.Equal({"1", "0", "0", "0", "0", "0", "0", "0"}, Column(f, 2, Enumerable.Range(8, 8)))
+            Assert.Equal({"0", "0", "0", "1", "0", "1", "0", "1023"}, Rig.Column(f.DGV_GPO_00, 1, Enumerable.Range(8, 8)))
+            Assert.Equal({"1", "0", "0", "0", "0", "0", "0", "0"}, Rig.Column(f.DGV_GPO_00, 2, Enumerable.Range(8, 8)))
             Rig.Click(f.BTN_GPO_02)
             Assert.Equal("ON", f.BTN_GPO_02.Text)
             Rig.Click(f.BTN_GPO_02)

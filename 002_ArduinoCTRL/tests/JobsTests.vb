@@ -1,8 +1,4 @@
 Public Class JobsTests
-    Private Shared Function Lines(box As TextBox) As String()
-        Return box.Text.Split({vbCrLf}, StringSplitOptions.None)
-    End Function
-
     <Fact>
     Public Sub ConsoleCommandsOfEveryModePrintTheirAnswers()
         Using rig As New Rig("--board teensy --i2c 50,51")
@@ -11,7 +7,7 @@ Public Class JobsTests
                                        "w 50 00 F0", "wb 50 00 05 0F", "r 50 00 01", "cs 01 r 50 00 02", "i2cs 08 77", "i2cc 00 00", "l 01 01", "g 00 01 10", "l 00 00"}
                 Rig.Enter(f.TB_I2C_00, cmd)
             Next
-            Dim out As String() = Lines(f.I2cOutput)
+            Dim out As String() = Rig.Lines(f.I2cOutput)
             Assert.Equal({"> g 00 01 05", "D7 D6 D5 D4 D3 D2 A1 A0", "0 0 0 1 0 1 0000 1023",
                           "> s 00 12 34", "12 34 ", "> p 01 05", "GPO pattern output starts.", "> c 01 40 00 50", "Clock starts.",
                           "> u 00 41 42 02", "41 42 ", "> cfg 01", "Succeeded.", "> debug 01 02 AA", "AA 91 ", "> delay 10",
@@ -37,14 +33,14 @@ Public Class JobsTests
             Rig.Click(f.BTN_I2C2_02)
             Rig.Click(f.BTN_I2C2_03)
             Dim expected As String() = {"> w 50 20 AA BB", "Succeeded.", "> r 50 20 02", "AA BB ", "> i2cs 08 77", "50 51 ", "> i2cc 00 00", "Succeeded.", ""}
-            Assert.Equal(expected, Lines(f.I2c2OutputBox))
-            Assert.Equal(expected, Lines(f.I2cOutput))
+            Assert.Equal(expected, Rig.Lines(f.I2c2OutputBox))
+            Assert.Equal(expected, Rig.Lines(f.I2cOutput))
             Rig.Click(f.BTN_I2C2_01)
             Assert.Equal("", f.I2c2OutputBox.Text)
         End Using
         Using rig As New Rig("--board teensy --i2c ,")
             Rig.Click(rig.Form.BTN_I2C2_02)
-            Assert.Equal({"> i2cs 08 77", "No I2C Devices were found.", ""}, Lines(rig.Form.I2c2OutputBox))
+            Assert.Equal({"> i2cs 08 77", "No I2C Devices were found.", ""}, Rig.Lines(rig.Form.I2c2OutputBox))
         End Using
     End Sub
 
@@ -55,16 +51,12 @@ Public Class JobsTests
             File.WriteAllLines("script.txt", {"// two registers", "w 50 10 AB", "+ CD", "r 50 10 02"})
             Rig.DropFile(f.TB_I2C_02, Path.GetFullPath("script.txt"))
             Rig.Click(f.BTN_I2C_04)
-            Assert.Equal({"> w 50 10 AB + CD", "Succeeded.", "> r 50 10 02", "AB CD ", ""}, Lines(f.TB_I2C_03))
+            Assert.Equal({"> w 50 10 AB + CD", "Succeeded.", "> r 50 10 02", "AB CD ", ""}, Rig.Lines(f.TB_I2C_03))
             Rig.Click(f.BTN_I2C_02)
             Rig.Click(f.BTN_I2C_03)
             Assert.Equal("", f.TB_I2C_02.Text & f.TB_I2C_03.Text)
         End Using
     End Sub
-
-    Private Shared Function Column(f As Form1, col As Integer, rows As IEnumerable(Of Integer)) As String()
-        Return rows.Select(Function(r) CStr(f.GpoTable.Rows(r).Cells(col).Value)).ToArray()
-    End Function
 
     <Fact>
     Public Sub PatternTextAndBitGridFollowEachOther()
@@ -72,7 +64,7 @@ Public Class JobsTests
             Dim f As Form1 = rig.Form
             Rig.Enter(f.GpoPinList, "05 a0")
             Assert.Equal("05 A0", f.GpoPinList.Text)
-            Assert.Equal({"05", "Z", "Z", "0", "1", "0", "1"}, Column(f, 1, Enumerable.Range(0, 7)))
+            Assert.Equal({"05", "Z", "Z", "0", "1", "0", "1"}, Rig.Column(f.GpoTable, 1, Enumerable.Range(0, 7)))
             f.GpoTable.Rows(1).Cells(1).Value = "1"
             Assert.Equal("A5 A0", f.GpoPinList.Text)
             Rig.Click(f.BTN_GPO_00)
@@ -88,8 +80,8 @@ Public Class JobsTests
             f.GpoPinNumber.Value = 100
             Rig.Click(f.BTN_GPO_01)
             Assert.Contains("> g 00 64 05 A0", f.I2cOutput.Text)
-            Assert.Equal({"0", "0", "0", "1", "0", "1", "0", "1023"}, Column(f, 1, Enumerable.Range(8, 8)))
-            Assert.Equal({"1", "0", "0", "0", "0", "0", "0", "0"}, Column(f, 2, Enumerable.Range(8, 8)))
+            Assert.Equal({"0", "0", "0", "1", "0", "1", "0", "1023"}, Rig.Column(f.GpoTable, 1, Enumerable.Range(8, 8)))
+            Assert.Equal({"1", "0", "0", "0", "0", "0", "0", "0"}, Rig.Column(f.GpoTable, 2, Enumerable.Range(8, 8)))
             Rig.Click(f.BTN_GPO_02)
             Assert.Equal("ON", f.BTN_GPO_02.Text)
             Rig.Click(f.BTN_GPO_02)
@@ -106,7 +98,7 @@ Public Class JobsTests
             f.SpiSecondOption.SelectedIndex = 2
             f.SpiThirdOption.SelectedIndex = 3
             Rig.Enter(f.SpiCommandInput, "12 ab 5")
-            Assert.Equal({"> s 2B 12 AB 05", "12 AB 05 ", ""}, Lines(f.SpiResponseOutput))
+            Assert.Equal({"> s 2B 12 AB 05", "12 AB 05 ", ""}, Rig.Lines(f.SpiResponseOutput))
             Rig.Click(f.BTN_SPI_00)
             Rig.Click(f.BTN_SPI_01)
             Assert.Equal("", f.SpiCommandInput.Text & f.SpiResponseOutput.Text)
@@ -140,7 +132,7 @@ Public Class JobsTests
             f.CB_UART_02.SelectedIndex = 1
             f.NUD_UART_00.Value = 2
             Rig.Enter(f.TB_UART_00, "41 42 43")
-            Assert.Equal({"> u 46 41 42 43 02", "41 42 ", ""}, Lines(f.TB_UART_01))
+            Assert.Equal({"> u 46 41 42 43 02", "41 42 ", ""}, Rig.Lines(f.TB_UART_01))
             Rig.Click(f.BTN_UART_00)
             Rig.Click(f.BTN_UART_01)
             Assert.Equal("", f.TB_UART_00.Text & f.TB_UART_01.Text)

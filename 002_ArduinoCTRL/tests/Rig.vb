@@ -73,6 +73,16 @@ Public NotInheritable Class Rig
         Raise(box, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Return)))
     End Sub
 
+    ''' <summary>The lines of a text box.</summary>
+    Public Shared Function Lines(box As TextBox) As String()
+        Return box.Text.Split({vbCrLf}, StringSplitOptions.None)
+    End Function
+
+    ''' <summary>The cells of a grid column in the given rows, as text.</summary>
+    Public Shared Function Column(grid As DataGridView, col As Integer, rows As IEnumerable(Of Integer)) As String()
+        Return rows.Select(Function(r) CStr(grid.Rows(r).Cells(col).Value)).ToArray()
+    End Function
+
     ''' <summary>Raises a control's event through its On... method, as Windows Forms does.</summary>
     Public Shared Sub Raise(c As Control, onEvent As String, e As EventArgs)
         c.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
