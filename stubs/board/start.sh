@@ -23,4 +23,5 @@ if [ -n "$port" ]; then
 fi
 [ $# -gt 0 ] || exit 0
 trap '[ -z "$port" ] || kill "$(cat "$port.pid")" 2>/dev/null; rm -f "$port.pid"' EXIT
+trap 'exit 143' INT TERM HUP
 LD_PRELOAD="$here/bin/libptymodem.so${LD_PRELOAD:+:$LD_PRELOAD}" "$@"
