@@ -25,6 +25,10 @@ Public NotInheritable Class Rig
         Directory.CreateDirectory(Dir)
         Environment.CurrentDirectory = Dir
         If board IsNot Nothing Then StartBoard(board)
+        ' Mono's file dialog spins for ever when the folder it remembers is gone.
+        Dim config As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), ".mono", "mwf_config")
+        Dim last As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(If(File.Exists(config), File.ReadAllText(config), ""), "name=""LastFolder"" type=""string"">([^<]+)<")
+        If last.Success Then Directory.CreateDirectory(last.Groups(1).Value)
         AddHandler answerer.Tick, AddressOf AnswerDialogs
         answerer.Start()
         Form = New Form1()
