@@ -468,8 +468,9 @@ Partial Public Class Form1
             End While
         End If
         If CK_NOT_COMMOUT(help) Then I2C_Main(help, Me.TB_I2C_03)
+        ' A lost port has disabled the form mid-script, and the buttons stay off with it.
         For i = 0 To (i2cBTN.Length - 1)
-            i2cBTN(i).Enabled = True
+            i2cBTN(i).Enabled = Me.SerialPort1.IsOpen
         Next
     End Sub
     Private Sub Turn_BTN(ByVal trgBTN As Button)

@@ -11,10 +11,10 @@ Public Class Form2
     Dim strFILEname2 As String = "./log_output.csv"
 
     ''' <summary>
-    ''' This also runs each time the window is shown or hidden, so it always comes back idle, with
-    ''' no data and a 100 us range.
+    ''' This runs once, when the window is first shown; hiding and showing it again keeps the
+    ''' logger's state and data.
     ''' </summary>
-    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load, Me.VisibleChanged
+    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         logCT = {CT_LOG_00, CT_LOG_01, CT_LOG_02, CT_LOG_03}
         logBTN = {BTN_LOG_00, BTN_LOG_01, BTN_LOG_02, BTN_LOG_03, BTN_LOG_04}
         logTB = {TB_LOG_00, TB_LOG_01}
@@ -31,7 +31,7 @@ Public Class Form2
 
     End Sub
 
-    Private Sub Form2_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.Closing
+    Private Sub Form2_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' The form is hidden instead of closed so this instance can be shown again.
         e.Cancel = True
         Me.Visible = False
@@ -113,11 +113,14 @@ Public Class Form2
                     uintDATA(cnt) = uintDATA(cnt) And &HF
                 Next
                 Output_LOG_CSV(strFILEname2)
-                Get_End_Time()
-                For cnt = 0 To 3
-                    Put_WAVEFORM(cnt, logCT(cnt))
-                Next
-                BTN_LOG_02_Click_Main()
+                ' Get_End_Time needs a sample, so as after a load only samples are drawn.
+                If cntDATA > 0 Then
+                    Get_End_Time()
+                    For cnt = 0 To 3
+                        Put_WAVEFORM(cnt, logCT(cnt))
+                    Next
+                    BTN_LOG_02_Click_Main()
+                End If
                 Rtn_Val = True
             End If
 
@@ -292,52 +295,52 @@ Public Class Form2
 
         If System.IO.File.Exists(measFileName) Then
 
-            Dim sr As New System.IO.StreamReader(measFileName)
-            Dim str As String
-            str = sr.ReadLine()
-            ' Only files whose first line matches the header written by Output_LOG_CSV are read;
-            ' later lines starting with '#' are skipped.
-            If str = "#This file is for ACTRL Logger." Then
+            Using sr As New System.IO.StreamReader(measFileName)
+                Dim str As String
+                str = sr.ReadLine()
+                ' Only files whose first line matches the header written by Output_LOG_CSV are read;
+                ' later lines starting with '#' and blank lines are skipped.
+                If str = "#This file is for ACTRL Logger." Then
 
-                cntDATA = 0
-                Do While sr.Peek() >= 0
-                    str = sr.ReadLine()
-                    If (Not (str.Substring(0, 1) = "#")) Then
-                        temp1 = str.Split(","c)
-                        If temp1.Length < 5 Then    'too short column
-                            MsgBox("Syntax error")
-                            cntDATA = 0
-                            Exit Do
-                        End If
-                        For cnt = 0 To 4
-                            If Not IsNumeric(temp1(cnt)) Then
+                    cntDATA = 0
+                    Do While sr.Peek() >= 0
+                        str = sr.ReadLine()
+                        If str <> "" AndAlso (Not (str.Substring(0, 1) = "#")) Then
+                            temp1 = str.Split(","c)
+                            If temp1.Length < 5 OrElse cntDATA > uintTIME.Length - 1 Then    'too short column or too many rows
                                 MsgBox("Syntax error")
                                 cntDATA = 0
-                                GoTo ExitHere
+                                Exit Do
                             End If
-                        Next
-                        ' The file holds microseconds; uintTIME counts quarter microseconds.
-                        uintTIME(cntDATA) = CDbl(temp1(0)) * 4
-                        buffer = 0
-                        For cnt = 1 To 4
-                            If temp1(cnt) > 0 Then
-                                ' Any value above 0 sets the bit; column 1 weighs 8 (L3) and
-                                ' column 4 weighs 1 (L0), so 1,0,0,1 gives 9.
-                                buffer += 2 ^ (4 - cnt)
-                            End If
-                        Next
-                        uintDATA(cntDATA) = buffer
+                            For cnt = 0 To 4
+                                If Not IsNumeric(temp1(cnt)) Then
+                                    MsgBox("Syntax error")
+                                    cntDATA = 0
+                                    GoTo ExitHere
+                                End If
+                            Next
+                            ' The file holds microseconds; uintTIME counts quarter microseconds.
+                            uintTIME(cntDATA) = CDbl(temp1(0)) * 4
+                            buffer = 0
+                            For cnt = 1 To 4
+                                If temp1(cnt) > 0 Then
+                                    ' Any value above 0 sets the bit; column 1 weighs 8 (L3) and
+                                    ' column 4 weighs 1 (L0), so 1,0,0,1 gives 9.
+                                    buffer += 2 ^ (4 - cnt)
+                                End If
+                            Next
+                            uintDATA(cntDATA) = buffer
 
-                        cntDATA += 1
-                    End If
-                Loop
+                            cntDATA += 1
+                        End If
+                    Loop
 
-            Else
-                MsgBox("Not Log file.")
-            End If
+                Else
+                    MsgBox("Not Log file.")
+                End If
 
 ExitHere:
-            sr.Close()
+            End Using
 
             If cntDATA > 0 Then
                 Get_End_Time()

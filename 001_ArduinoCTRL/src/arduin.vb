@@ -156,9 +156,14 @@ Module arduin
         CommandParse = general.SET_STYLE(CMD).Split(" ")
 
         If CommandParse(0) = "delay" Then
+            ' A missing or non-numeric count is a syntax error, like a bad hex token below.
+            If CommandParse.Length < 2 OrElse Not IsNumeric(CommandParse(1)) Then
+                ARD_RESP(0) = RC_FAIL_SYNTAX
+                Return ARD_RESP
+            End If
             Dim delay As Integer = CommandParse(1)
 
-            If delay > 10000 Then
+            If delay > 10000 OrElse delay < 0 Then
                 ARD_RESP(0) = RC_FAIL_SYNTAX
             Else
                 Thread.Sleep(delay)
@@ -419,7 +424,7 @@ Module arduin
                     ' bytes. For example, 10 entries gives 52, so indices 3 to 52 receive 50
                     ' bytes.
                     TO_delay_LOG = (CInt(byteLength(0) * (2 ^ 8) + byteLength(1)) * 5) + 2
-                    ReDim byteRead(TO_delay_LOG + 2)
+                    ReDim byteRead(TO_delay_LOG)
                     ' The status is replaced by RC_PASS_LOG so callers can tell a log dump from a
                     ' plain pass.
                     byteRead(0) = RC_PASS_LOG
@@ -573,8 +578,11 @@ Module arduin
 
         RET = SP1.ReadByte
 
-        ' The data bytes are read whatever status came back, so the board must always send
-        ' DAT.Length of them.
+        ' The board sends the data bytes only after RC_PASS, as Serial_IO also expects.
+        If RET <> RC_PASS Then
+            Return RET
+        End If
+
         For intIDX = 0 To DAT.Length - 1
             If CK_Read_TO(intTIMEOUT) = False Then
                 Return RC_FAIL_ARD
@@ -610,6 +618,10 @@ Module arduin
 
         RET = SP1.ReadByte
 
+        If RET <> RC_PASS Then
+            Return RET
+        End If
+
         For intIDX = 0 To DAT.Length - 1
             If CK_Read_TO(intTIMEOUT) = False Then
                 Return RC_FAIL_ARD
@@ -626,6 +638,12 @@ Module arduin
         Dim intIDX As Integer
         Dim byteOutARR(DAT.Length + 1) As Byte
         Dim byteInARR(DAT.Length) As Byte
+
+        If setSP1 = 0 Then
+            ReDim byteInARR(0)
+            byteInARR(0) = RC_FAIL_NoSerialPort
+            Return byteInARR
+        End If
 
         byteOutARR(0) = MODE_SPI
         ' Packs bit order into bit 5, the clock divider into bits 2 to 4, and the mode into bits 0
@@ -665,6 +683,12 @@ Module arduin
         Dim intIDX As Integer
         Dim byteOutARR(DAT.Length + 1 + 1) As Byte
         Dim byteInARR(READ_DATA_LENGTH) As Byte
+
+        If setSP1 = 0 Then
+            ReDim byteInARR(0)
+            byteInARR(0) = RC_FAIL_NoSerialPort
+            Return byteInARR
+        End If
 
         byteOutARR(0) = MODE_UART
         ' Stop-bit selection goes into bit 2 and parity into bits 0 to 1. For example, 1, 2 gives

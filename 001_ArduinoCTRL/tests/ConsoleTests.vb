@@ -7,7 +7,8 @@ Public Class ConsoleTests
             Rig.Enter(f.TB_I2C_00, "r 50 00 02")
             Rig.Enter(f.TB_I2C_00, "w 51 00 01")
             Rig.Enter(f.TB_I2C_00, "x 00")
-            Assert.Equal({"> w 50 00 12 34", "Succeeded.", "> r 50 00 02", "12 34 ", "> w 51 00 01", "I2C NACK", "> x 00", "Syntax error.", ""},
+            Rig.Enter(f.TB_I2C_00, "delay x")
+            Assert.Equal({"> w 50 00 12 34", "Succeeded.", "> r 50 00 02", "12 34 ", "> w 51 00 01", "I2C NACK", "> x 00", "Syntax error.", "> delay x", "Syntax error.", ""},
                          Rig.Lines(f.TB_I2C_01))
             f.TB_I2C_02.Text = "w 50 00 01"
             f.TB_I2C_03.Text = "out"

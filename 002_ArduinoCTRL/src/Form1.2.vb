@@ -222,11 +222,11 @@ Partial Public Class Form1
             tmp(0) = PortTextBox.Text
             counter = 0
             ' Slot 0 holds the port already in PortTextBox, so it is tried before any port found
-            ' by the query. At most 15 more entries fit after it, and a sixteenth matching device
-            ' raises an index error.
+            ' by the query. The array grows past its 16 slots when more devices match.
             counter = counter + 1
             '      Take the COM port listing
             For Each managementObj In queryCollection
+                If counter > tmp.Length - 1 Then ReDim Preserve tmp(counter)
                 tmp(counter) = managementObj.Item("Caption")
                 counter = counter + 1
             Next
@@ -660,9 +660,9 @@ Next_Move:
         ' Check if Not Amend and CommentOut LinE (Last Line)
         If CK_NOT_COMMOUT(MasterCMD) Then I2C_Main(MasterCMD, TB_I2C_03)
 
-        ' Enable All BTN after execution
+        ' Enable All BTN after execution, unless a lost port has disabled the form mid-script
         For lineNUM = 0 To i2cBTN.Length - 1
-            i2cBTN(lineNUM).Enabled = True
+            i2cBTN(lineNUM).Enabled = SerialPort1.IsOpen
         Next
     End Sub
 

@@ -22,11 +22,11 @@ Public Class Form2
     Dim strFILEname2 As String = "./log_output.csv"                               'csvの名前を設定
 
     ''' <summary>
-    ''' This also runs on every VisibleChanged event, including the hide in Form2_Closing. Each show
-    ''' or hide resets the logger state and sets cntDATA to 0, while the charts keep the old traces.
+    ''' This runs once, when the window is first shown; the hide in Form2_Closing keeps the logger
+    ''' state and data for the next show.
     ''' </summary>
     Private Sub Form2_Load(sender As Object, e As EventArgs) _
-    Handles Me.Load, Me.VisibleChanged
+    Handles Me.Load
 
         '各種初期化
         logCT = {CT_LOG_00, CT_LOG_01, CT_LOG_02, CT_LOG_03}
@@ -50,7 +50,7 @@ Public Class Form2
         BTN_LOG_00.Enabled = True
     End Sub
 
-    Private Sub Form2_Closing(sender As Object, e As FormClosingEventArgs) Handles Me.Closing
+    Private Sub Form2_Closing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' The close is cancelled and the form hidden instead, so the same instance and its data
         ' can be shown again.
         e.Cancel = True
@@ -136,6 +136,8 @@ Public Class Form2
         Next
         'csv保存と終了時間の取得
         Call Output_LOG_CSV(strFILEname2)
+        ' Get_End_Time needs a sample, so, as after a load, nothing is drawn without one.
+        If cntDATA = 0 Then Return True
         Call Get_End_Time()
 
         For cntINT = 0 To 3
@@ -301,54 +303,55 @@ Public Class Form2
             Dim strTAG As String
             strTAG = OpenFileDialog1.FileName
             If System.IO.File.Exists(strTAG) = True Then                          'ファイルがある場合
-                Dim strOPEN As New System.IO.StreamReader(strTAG)                 '読み込む場合
-                Dim strBUFF As String = strOPEN.ReadLine                         'ロガーのファイル(#This..)を読んで、
-                ' The first line must match the header written by Output_LOG_CSV exactly.
-                If strBUFF = "#This file is for ACTRL Logger." Then               '合っていたら
-                    cntDATA = 0
-                    '時間記録を配列にうつす
-                    Do Until strOPEN.Peek() < 0                                   'EOFまで
-                        strBUFF = strOPEN.ReadLine                               'ロガーのファイルを読み取る
-                        If strBUFF.Substring(0, 1) <> "#" Then                    '行頭が#だったら読み込まない。(コメントを想定)
-                            Dim strSPL() As String = strBUFF.Split(",")           '読み込んだ内容を配列化(コンマで区切る)
-                            '読み込んだ内容がおかしかったら
-                            If strSPL.Length < 5 Then
-                                MsgBox("Syntax error")
-                                ' With the count cleared, the charts and controls are left as they
-                                ' were after a syntax error.
-                                cntDATA = 0                                         'データ数をクリア
-                                Exit Do
-                            End If
-
-                            Dim bytBUFF As Byte, cntINT As Integer
-                            For cntINT = 0 To 4
-                                If IsNumeric(strSPL(cntINT)) = False Then
+                Using strOPEN As New System.IO.StreamReader(strTAG)                 '読み込む場合
+                    Dim strBUFF As String = strOPEN.ReadLine                         'ロガーのファイル(#This..)を読んで、
+                    ' The first line must match the header written by Output_LOG_CSV exactly.
+                    If strBUFF = "#This file is for ACTRL Logger." Then               '合っていたら
+                        cntDATA = 0
+                        '時間記録を配列にうつす
+                        Do Until strOPEN.Peek() < 0                                   'EOFまで
+                            strBUFF = strOPEN.ReadLine                               'ロガーのファイルを読み取る
+                            If strBUFF <> "" AndAlso strBUFF.Substring(0, 1) <> "#" Then '行頭が#、空行だったら読み込まない。(コメントを想定)
+                                Dim strSPL() As String = strBUFF.Split(",")           '読み込んだ内容を配列化(コンマで区切る)
+                                '読み込んだ内容がおかしかったら
+                                ' A short row, or one more than the 4096 that the arrays hold.
+                                If strSPL.Length < 5 OrElse cntDATA > uintTIME.Length - 1 Then
                                     MsgBox("Syntax error")
-                                    cntDATA = 0                                   'データ数をクリア
+                                    ' With the count cleared, the charts and controls are left as they
+                                    ' were after a syntax error.
+                                    cntDATA = 0                                         'データ数をクリア
                                     Exit Do
                                 End If
-                            Next
 
-                            ' Times are converted back to quarter units, for example 250.25 gives
-                            ' 1001.
-                            uintTIME(cntDATA) = CDbl(strSPL(0)) * 4
-                            bytBUFF = 0
-                            For cntINT = 1 To 4
-                                ' Columns 1-4 hold L3..L0, so column k sets bit 4-k, and any value
-                                ' above 0 counts as high. For example, the row 250.25,1,0,0,1
-                                ' gives 8+1 = 9.
-                                If strSPL(cntINT) > 0 Then                        'L3,L2,L1,L0がHighなら
-                                    bytBUFF = bytBUFF + 2 ^ (4 - cntINT)
-                                End If
-                            Next
-                            uintDATA(cntDATA) = bytBUFF
-                            cntDATA += 1                                          'データ数を増やす
-                        End If
-                    Loop
-                Else                                                              '合っていなかったら
-                    MsgBox("Not Log file.")                                       'ログファイルではない。
-                End If
-                strOPEN.Close()
+                                Dim bytBUFF As Byte, cntINT As Integer
+                                For cntINT = 0 To 4
+                                    If IsNumeric(strSPL(cntINT)) = False Then
+                                        MsgBox("Syntax error")
+                                        cntDATA = 0                                   'データ数をクリア
+                                        Exit Do
+                                    End If
+                                Next
+
+                                ' Times are converted back to quarter units, for example 250.25 gives
+                                ' 1001.
+                                uintTIME(cntDATA) = CDbl(strSPL(0)) * 4
+                                bytBUFF = 0
+                                For cntINT = 1 To 4
+                                    ' Columns 1-4 hold L3..L0, so column k sets bit 4-k, and any value
+                                    ' above 0 counts as high. For example, the row 250.25,1,0,0,1
+                                    ' gives 8+1 = 9.
+                                    If strSPL(cntINT) > 0 Then                        'L3,L2,L1,L0がHighなら
+                                        bytBUFF = bytBUFF + 2 ^ (4 - cntINT)
+                                    End If
+                                Next
+                                uintDATA(cntDATA) = bytBUFF
+                                cntDATA += 1                                          'データ数を増やす
+                            End If
+                        Loop
+                    Else                                                              '合っていなかったら
+                        MsgBox("Not Log file.")                                       'ログファイルではない。
+                    End If
+                End Using
                 ' Only a load that yields samples redraws the charts and enables the controls.
                 If cntDATA > 0 Then
                     Dim cntINT As Integer
@@ -376,7 +379,8 @@ Public Class Form2
     Private Sub CT_LOG_MouseMove(sender As Object, e As MouseEventArgs) _
     Handles CT_LOG_00.MouseMove, CT_LOG_01.MouseMove, _
             CT_LOG_02.MouseMove, CT_LOG_03.MouseMove                              'マウスが移動した時
-        If e.Button = Windows.Forms.MouseButtons.Left Then                        '左ボタンなら
+        ' A drag is only one that began with a mouse-down on a chart.
+        If e.Button = Windows.Forms.MouseButtons.Left AndAlso sPos IsNot Nothing Then '左ボタンなら
             Dim seSeries As New DataVisualization.Charting.Series
             Dim eeSeries As New DataVisualization.Charting.Series
             Dim reSeries As New DataVisualization.Charting.Series
@@ -469,7 +473,7 @@ Public Class Form2
     Private Sub CT_LOG_MouseUp(sender As Object, e As MouseEventArgs) _
     Handles CT_LOG_00.MouseUp, CT_LOG_01.MouseUp, _
             CT_LOG_02.MouseUp, CT_LOG_03.MouseUp                                  'マウスがアップした時
-        If e.Button = Windows.Forms.MouseButtons.Left Then                        '左ボタンなら
+        If e.Button = Windows.Forms.MouseButtons.Left AndAlso sPos IsNot Nothing Then '左ボタンなら
 
             Dim cntCHART As Integer
             For cntCHART = 0 To 3
@@ -522,6 +526,8 @@ Public Class Form2
                 TB_LOG_01.Text = sglTB
                 Call BTN_LOG_01_Click_Main()
             End If
+            ' The drag ends here; a later mouse-up without a mouse-down is not one.
+            sPos = Nothing
             Exit Sub
         Else
             Exit Sub

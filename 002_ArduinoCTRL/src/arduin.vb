@@ -126,10 +126,12 @@ Module arduin
         Dim spCMD() As String = inCMD.Split(" "c)
 
         If spCMD(0) = "delay" Then
+            ' A missing or non-numeric count is a syntax error, like a bad hex token below.
+            If spCMD.Length < 2 OrElse Not IsNumeric(spCMD(1)) Then Return {RC_FAIL_SYNTAX}
             Dim intDelay As Integer = CInt(spCMD(1))
             ' Delays are capped at 10 s. The sleep blocks the calling thread, and nothing is sent
             ' to the board.
-            If intDelay > 10000 Then
+            If intDelay > 10000 OrElse intDelay < 0 Then
                 Return {RC_FAIL_SYNTAX}
             Else
                 Threading.Thread.Sleep(intDelay)
@@ -358,7 +360,7 @@ Module arduin
                     ' The reply starts with a 16-bit count of 5-byte entries, high byte first.
                     ' Example: 00 03 gives DL = 3 × 5 + 2 = 17.
                     Dim DL As Integer = CInt(rr(0) * 256.0 + rr(1)) * 5 + 2
-                    ReDim byteRES(DL + 2)
+                    ReDim byteRES(DL)
                     byteRES(0) = RC_PASS_LOG
                     byteRES(1) = CByte(rr(0))
                     byteRES(2) = CByte(rr(1))
@@ -521,6 +523,8 @@ Module arduin
                 Return RC_FAIL_ARD
             Else
                 r = CByte(SP1.ReadByte)
+                ' Data bytes follow only RC_PASS, as in Serial_IO.
+                If r <> RC_PASS Then Return r
                 For j = 0 To DAT.Length - 1
                     If Not CK_Read_TO(intTIMEOUT) Then
                         Return RC_FAIL_ARD
@@ -552,6 +556,8 @@ Module arduin
                 Return RC_FAIL_ARD
             Else
                 r = CByte(SP1.ReadByte)
+                ' Data bytes follow only RC_PASS, as in Serial_IO.
+                If r <> RC_PASS Then Return r
                 For j = 0 To DAT.Length - 1
                     If Not CK_Read_TO(intTIMEOUT) Then
                         Return RC_FAIL_ARD

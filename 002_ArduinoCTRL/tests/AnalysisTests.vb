@@ -45,6 +45,8 @@ Public Class AnalysisTests
             logger.TB_LOG_01.Text = "1000"
             Dim w As Integer = logger.CT_LOG_00.Width - 96
             Dim chart As Control = logger.CT_LOG_02
+            ' A mouse-up with no mouse-down before it, as after a double-click in a file dialog.
+            Rig.Raise(chart, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 48 + w \ 4, 10, 0))
             Rig.Raise(chart, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 48 + w \ 2, 10, 0))
             Rig.Raise(chart, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 48 + w \ 3, 10, 0))
             Rig.Raise(chart, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 48 + w \ 4, 10, 0))
@@ -52,6 +54,9 @@ Public Class AnalysisTests
             Rig.Raise(chart, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 48 + w \ 4, 10, 0))
             Assert.Equal({CStr(Math.Round(1000.0 * (w \ 4) / w)), CStr(Math.Round(1000.0 * (w \ 2) / w))}, {logger.TB_LOG_00.Text, logger.TB_LOG_01.Text})
             Assert.Equal(CDbl(logger.TB_LOG_01.Text), logger.CT_LOG_03.ChartAreas(0).AxisX.Maximum)
+            Dim range As String() = {logger.TB_LOG_00.Text, logger.TB_LOG_01.Text}
+            Rig.Raise(chart, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 48 + w \ 4, 10, 0))
+            Assert.Equal(range, {logger.TB_LOG_00.Text, logger.TB_LOG_01.Text})
         End Using
     End Sub
 End Class

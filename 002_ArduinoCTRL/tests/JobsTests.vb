@@ -3,19 +3,19 @@ Public Class JobsTests
     Public Sub ConsoleCommandsOfEveryModePrintTheirAnswers()
         Using rig As New Rig("--board teensy --i2c 50,51")
             Dim f As Form1 = rig.Form
-            For Each cmd As String In {"g 00 01 05", "s 00 12 34", "p 01 05", "c 01 40 00 50", "u 00 41 42 02", "cfg 01", "debug 01 02 AA", "delay 10",
+            For Each cmd As String In {"g 00 01 05", "s 00 12 34", "p 01 05", "c 01 40 00 50", "u 00 41 42 02", "cfg 01", "debug 01 02 AA", "delay 10", "delay x",
                                        "w 50 00 F0", "wb 50 00 05 0F", "r 50 00 01", "cs 01 r 50 00 02", "i2cs 08 77", "i2cc 00 00", "l 01 01", "g 00 01 10", "l 00 00"}
                 Rig.Enter(f.TB_I2C_00, cmd)
             Next
             Dim out As String() = Rig.Lines(f.I2cOutput)
             Assert.Equal({"> g 00 01 05", "D7 D6 D5 D4 D3 D2 A1 A0", "0 0 0 1 0 1 0000 1023",
                           "> s 00 12 34", "12 34 ", "> p 01 05", "GPO pattern output starts.", "> c 01 40 00 50", "Clock starts.",
-                          "> u 00 41 42 02", "41 42 ", "> cfg 01", "Succeeded.", "> debug 01 02 AA", "AA 91 ", "> delay 10",
+                          "> u 00 41 42 02", "41 42 ", "> cfg 01", "Succeeded.", "> debug 01 02 AA", "AA 91 ", "> delay 10", "> delay x", "Syntax error.",
                           "> w 50 00 F0", "Succeeded.", "> wb 50 00 05 0F", "Succeeded.", "> r 50 00 01", "F5 ", "> cs 01 r 50 00 02", "F5 00 ",
                           "> i2cs 08 77", "50 51 ", "> i2cc 00 00", "Succeeded.",
                           "> l 01 01", "Start Logging", "> g 00 01 10", "D7 D6 D5 D4 D3 D2 A1 A0", "0 1 0 0 0 0 0000 0000", "> l 00 00",
-                          "0" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "1"}, out.Take(35).ToArray())
-            Assert.Matches("^[0-9.]+\t0\t1\t0\t0$", out(35))
+                          "0" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "1"}, out.Take(37).ToArray())
+            Assert.Matches("^[0-9.]+\t0\t1\t0\t0$", out(37))
         End Using
     End Sub
 

@@ -22,6 +22,9 @@ Public Class LoggerTests
     Private Shared Function LogSomeChanges(f As Form1) As Form2
         Dim logger As Form2 = OpenLogger(f)
         Rig.Click(logger.BTN_LOG_00)
+        ' Closing the window only hides it: logging goes on.
+        logger.Close()
+        Assert.Same(logger, OpenLogger(f))
         Assert.Equal("Logging...", logger.L_LOG_00.Text)
         For Each b As Button In {f.BTN_GPO_D02, f.BTN_GPO_D03, f.BTN_GPO_D02}
             Rig.Click(b)
@@ -86,6 +89,7 @@ Public Class LoggerTests
             Assert.Equal({"Not Log file."}, rig.Messages)
             Assert.Equal(before, Points(logger.CT_LOG_00))
 
+            File.AppendAllText("saved.csv", vbCrLf)   ' a blank last line, as an editor may leave
             Using fresh As New Rig()
                 Dim other As Form2 = OpenLogger(fresh.Form)
                 fresh.DialogFile = Path.Combine(rig.Dir, "saved.csv")
@@ -93,7 +97,8 @@ Public Class LoggerTests
                 Assert.Equal(before, Points(other.CT_LOG_00))
                 fresh.DialogFile = Path.Combine(fresh.Dir, "again.csv")
                 Rig.Click(other.BTN_LOG_04)
-                Assert.Equal(File.ReadAllLines(Path.Combine(rig.Dir, "saved.csv")), File.ReadAllLines(Path.Combine(fresh.Dir, "again.csv")))
+                Assert.Equal(File.ReadAllLines(Path.Combine(rig.Dir, "log_output.csv")), File.ReadAllLines(Path.Combine(fresh.Dir, "again.csv")))
+                Assert.Empty(fresh.Messages)
             End Using
         End Using
     End Sub
