@@ -34,14 +34,14 @@ Partial Class Form1
     Friend WithEvents TB_I2C_03 As TextBox
     Friend WithEvents BTN_I2C_04 As Button
     Friend WithEvents TabPage4 As TabPage
-    Friend WithEvents GpoPinList As TextBox
+    Friend WithEvents GpoHexInput As TextBox
     Friend WithEvents Label13 As Label
     Friend WithEvents Label12 As Label
     Friend WithEvents L_GPIOM_0 As Label
     Friend WithEvents BTN_GPO_00 As Button
     Friend WithEvents BTN_GPO_01 As Button
     Friend WithEvents Label17 As Label
-    Friend WithEvents GpoPinNumber As NumericUpDown
+    Friend WithEvents GpoBitWidthNumeric As NumericUpDown
     Friend WithEvents GpoTable As DataGridView
     Friend WithEvents TabPage5 As TabPage
     Friend WithEvents BTN_SPI_00 As Button
@@ -50,11 +50,11 @@ Partial Class Form1
     Friend WithEvents Label15 As Label
     Friend WithEvents SpiCommandInput As TextBox
     Friend WithEvents SpiResponseOutput As TextBox
-    Friend WithEvents SpiThirdOption As ComboBox
+    Friend WithEvents SpiModeOption As ComboBox
     Friend WithEvents Label20 As Label
-    Friend WithEvents SpiSecondOption As ComboBox
+    Friend WithEvents SpiClockOption As ComboBox
     Friend WithEvents Label19 As Label
-    Friend WithEvents SpiFirstOption As ComboBox
+    Friend WithEvents SpiBitOrderOption As ComboBox
     Friend WithEvents Label16 As Label
     Friend WithEvents Label22 As Label
     Friend WithEvents Label23 As Label

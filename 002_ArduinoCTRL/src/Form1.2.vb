@@ -43,11 +43,11 @@ Partial Public Class Form1
         gpioCB1 = {CB_GPIO_00, CB_GPIO_01}
         gpioCB2 = {CB_GPIO_02, CB_GPIO_03}
         GpoButtons = {BTN_GPO_00, BTN_GPO_01, BTN_GPO_02}
-        gpoNUD = {GpoPinNumber, GpoValueNumeric}
+        gpoNUD = {GpoBitWidthNumeric, GpoRepeatNumeric}
         spiBTN = {BTN_SPI_00, BTN_SPI_01}
-        spiCB = {SpiFirstOption, SpiSecondOption, SpiThirdOption}
+        spiCB = {SpiBitOrderOption, SpiClockOption, SpiModeOption}
         SpiTextBoxes = {SpiCommandInput, SpiResponseOutput}
-        ClockNumericUpDowns = {ClockHighNumeric, ClockLowNumeric}
+        ClockNumericUpDowns = {ClockPeriodNumeric, ClockHighWidthNumeric}
         ClockLabels = {L_CLK_00, L_CLK_01, L_CLK_02, L_CLK_03, L_CLK_04}
         uartBTN = {BTN_UART_00, BTN_UART_01}
         uartCB = {CB_UART_00, CB_UART_01, CB_UART_02}
@@ -112,7 +112,7 @@ Partial Public Class Form1
         Next
 
         ' GPO Enables by item
-        GpoPinList.Enabled = SW
+        GpoHexInput.Enabled = SW
         GpoTable.Enabled = SW
 
         For counter = 0 To spiBTN.Length - 1
@@ -251,11 +251,11 @@ Partial Public Class Form1
                         If CK_BIT(try_cnt, 7) = 1 And CK_BIT(try_cnt, 6) = 1 Then
                             ' MAX32625PICO
                             StatusLabel.Text = "MAX32625PICO (Sketch: " & Hex(try_cnt) & ")"
-                            SpiSecondOption.Items.Clear()
+                            SpiClockOption.Items.Clear()
                             ' SPI clock choices are the base rate halved 1 to 7 times, e.g.
                             ' 48000/2 = 24000kHz down to 48000/128 = 375kHz.
                             For number As Integer = 1 To 7
-                                SpiSecondOption.Items.Add((48000 / 2 ^ number) & "kHz")
+                                SpiClockOption.Items.Add((48000 / 2 ^ number) & "kHz")
                             Next
                             L_GPIOM_0.Text = "usec (0 to 1023)"
                             L_CLK_00.Text = "24"                ' 24 MHz
@@ -267,9 +267,9 @@ Partial Public Class Form1
                         ElseIf CK_BIT(try_cnt, 7) = 1 Then
                             ' Teensy 4.0
                             StatusLabel.Text = "Teensy 4.0 (Sketch: " & Hex(try_cnt) & ")"
-                            SpiSecondOption.Items.Clear()
+                            SpiClockOption.Items.Clear()
                             For number As Integer = 1 To 7
-                                SpiSecondOption.Items.Add((100000 / 2 ^ number) & "kHz")
+                                SpiClockOption.Items.Add((100000 / 2 ^ number) & "kHz")
                             Next
                             L_GPIOM_0.Text = "usec (0 to 1023)"
                             L_CLK_00.Text = "100"               ' 100 MHz
@@ -278,9 +278,9 @@ Partial Public Class Form1
                         ElseIf CK_BIT(try_cnt, 6) = 1 Then
                             ' RAsberry Pi PICO
                             StatusLabel.Text = "Rasp Pi Pico (Sketch: " & Hex(try_cnt) & ")"
-                            SpiSecondOption.Items.Clear()
+                            SpiClockOption.Items.Clear()
                             For number As Integer = 1 To 7
-                                SpiSecondOption.Items.Add((20000 / 2 ^ number) & "kHz")
+                                SpiClockOption.Items.Add((20000 / 2 ^ number) & "kHz")
                             Next
                             L_GPIOM_0.Text = "usec (0 to 1023)"
                             L_CLK_00.Text = "125"               ' 125 MHz
@@ -289,9 +289,9 @@ Partial Public Class Form1
                         Else
                             '  Arduino
                             StatusLabel.Text = "Arduino (Sketch: " & Hex(try_cnt) & ")"
-                            SpiSecondOption.Items.Clear()
+                            SpiClockOption.Items.Clear()
                             For number As Integer = 1 To 7
-                                SpiSecondOption.Items.Add((16000 / 2 ^ number) & "kHz")
+                                SpiClockOption.Items.Add((16000 / 2 ^ number) & "kHz")
                             Next
                             L_GPIOM_0.Text = "msec (0 to 1023)"
                             L_CLK_00.Text = CStr(16)             ' 16 MHz
@@ -302,11 +302,11 @@ Partial Public Class Form1
 
                         Change_Label_Color(StatusLabel, 1)
                         '                Initialize parameters
-                        SpiSecondOption.SelectedIndex = 0      ' Initialize SPI Clock speed to the first item
+                        SpiClockOption.SelectedIndex = 0      ' Initialize SPI Clock speed to the first item
                         ' Writing 3 first makes the later write of 2 a real change, so
                         ' ValueChanged is raised even if the control already held 2.
-                        ClockHighNumeric.Value = 3             ' Initialize CLK0
-                        ClockHighNumeric.Value = 2
+                        ClockPeriodNumeric.Value = 3             ' Initialize CLK0
+                        ClockPeriodNumeric.Value = 2
 
                         ' The scan stops at the first port that answers with a new enough sketch.
                         Exit For
@@ -354,8 +354,8 @@ Partial Public Class Form1
         Enable_Forms(False)
 
         ' Clear SPI CB
-        While SpiSecondOption.Items.Count > 0
-            SpiSecondOption.Items.RemoveAt(0)
+        While SpiClockOption.Items.Count > 0
+            SpiClockOption.Items.RemoveAt(0)
         End While
 
         ' Close SerialPort
@@ -680,14 +680,14 @@ Next_Move:
     ''' <summary>
     ''' Handles KeyPress despite its name. Only Enter on a non-empty box reparses.
     ''' </summary>
-    Private Sub TB_GPO_00_TextChanged(sender As Object, e As KeyPressEventArgs) Handles GpoPinList.KeyPress
+    Private Sub TB_GPO_00_TextChanged(sender As Object, e As KeyPressEventArgs) Handles GpoHexInput.KeyPress
         '   Handles "MCU Code" -> Hex String to Hex Values
         '   Can handle one to many digits corresponding to bit output
 
-        If e.KeyChar = ChrW(Keys.Return) AndAlso GpoPinList.Text <> "" Then
+        If e.KeyChar = ChrW(Keys.Return) AndAlso GpoHexInput.Text <> "" Then
 
-            ' This event is specified to only executed when coming from GpoPinList
-            ' GpoPinList.Text is set by Button
+            ' This event is specified to only executed when coming from GpoHexInput
+            ' GpoHexInput.Text is set by Button
             e.Handled = True
             ' Cancels the Enter key so the box does not receive it.
             e.KeyChar = vbNullChar
@@ -698,20 +698,20 @@ Next_Move:
 
     Private Function DGV_GPO_00_Update() As Boolean
         '      Master Function to display and update Byte content on GpoTable
-        '      DGV_GPO_00_Update has access to GpoPinList and GpoTable as well
+        '      DGV_GPO_00_Update has access to GpoHexInput and GpoTable as well
 
         Dim Label0() As String = {
                 "BYTE", "D7_BIN", "D6_BIN", "D5_BIN", "D4_BIN", "D3_BIN", "D2_BIN", "(Blank)", "D7_BIN", "D6_BIN", "D5_BIN", "D4_BIN",
                 "D3_BIN", "D2_BIN", "A1_BIN", "A0_BIN"}
         ' The box is cleared below before parsing is known to succeed, so input that yields no
         ' bytes leaves the box empty and the grid unchanged.
-        Dim char0() As String = Regex.Split(SET_STYLE(GpoPinList.Text), "\s")
+        Dim char0() As String = Regex.Split(SET_STYLE(GpoHexInput.Text), "\s")
         Dim byte_out() As Byte
         Dim count0 As Integer
         Dim count1 As Integer
 
-        ' Clear GpoPinList and reset String from GpoTable
-        GpoPinList.Text = ""
+        ' Clear GpoHexInput and reset String from GpoTable
+        GpoHexInput.Text = ""
 
         ' Initiazed GpoTable Update Process
 
@@ -741,22 +741,22 @@ Next_Move:
             GpoTable.Rows(7).Height = 8
 
             ' One column per byte. Hex below 16 is padded to two digits in both the grid and
-            ' GpoPinList.
+            ' GpoHexInput.
             For count0 = 0 To byte_out.Length - 1
                 '    GPO Label
                 GpoTable.Columns.Add(count0 + 1, count0 + 1)
                 GpoTable.Columns(count0 + 1).Width = 24
                 If byte_out(count0) < 16 Then
-                    'GpoPinList Update GPO
-                    GpoPinList.AppendText("0")
+                    'GpoHexInput Update GPO
+                    GpoHexInput.AppendText("0")
                     GpoTable.Rows("0").Cells(count0 + 1).Value = "0" & Hex(byte_out(count0))
                 Else
                     GpoTable.Rows("0").Cells(count0 + 1).Value = Hex(byte_out(count0))
                 End If
-                ' Update String GpoPinList accordingly
-                GpoPinList.AppendText(Hex(byte_out(count0)))
+                ' Update String GpoHexInput accordingly
+                GpoHexInput.AppendText(Hex(byte_out(count0)))
                 ' SPACE Insert, Does not come at the end
-                If count0 < byte_out.Length - 1 Then GpoPinList.AppendText(" ")
+                If count0 < byte_out.Length - 1 Then GpoHexInput.AppendText(" ")
 
                 ' Row 1 shows bit 5 (D7) down to row 6, bit 0 (D2). Bits 7 and 6 act as drive
                 ' flags for rows 1 and 2. 0xE0 shows "1","0", while 0x20 shows "P","Z".
@@ -800,7 +800,7 @@ Next_Move:
     End Function
 
     Private Sub DGV_GPO_00_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GpoTable.CellValueChanged
-        '      DataGrid Change Triggers an update to GpoPinList
+        '      DataGrid Change Triggers an update to GpoHexInput
         '      Variables
         Dim byte_out() As Byte
         Dim BIT_char As String
@@ -827,7 +827,7 @@ Next_Move:
                 For count1 = 0 To 5
 
                     ' Integer cell values from the update read as "1"/"0". Any other text,
-                    ' including lowercase "p"/"z", exits without changing GpoPinList.
+                    ' including lowercase "p"/"z", exits without changing GpoHexInput.
                     BIT_char = GpoTable.Rows(1 + count1).Cells(1 + count0).Value
 
                     ' Index: Bit Index , Bit 70 = Row [1 2 ] vs Bit [7 6], Bit 5-0 = Row [1 - 6]
@@ -880,8 +880,8 @@ Next_Move:
                 End If
             Next
 
-            ' Update GPO_WR0 to GpoPinList and DGV_GPO_00_Update
-            GpoPinList.Text = GPO_WR0
+            ' Update GPO_WR0 to GpoHexInput and DGV_GPO_00_Update
+            GpoHexInput.Text = GPO_WR0
             ' The rebuild sets mask_event to 1 while it runs, so the cell writes it makes do not
             ' re-enter this handler.
             DGV_GPO_00_Update()
@@ -890,9 +890,9 @@ Next_Move:
 
     Private Sub BTN_GPO_00_Click(sender As Object, e As EventArgs) Handles BTN_GPO_00.Click
         ' Button will reset all GPO to 0
-        GpoPinNumber.Value = 1
+        GpoBitWidthNumeric.Value = 1
         ' Three zero bytes show every drive flag clear, so rows 1 and 2 read "Z" and the rest 0.
-        GpoPinList.Text = "00 00 00"
+        GpoHexInput.Text = "00 00 00"
         DGV_GPO_00_Update()
     End Sub
 End Class

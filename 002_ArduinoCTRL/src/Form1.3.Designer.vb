@@ -5,7 +5,6 @@ Partial Class Form1
     Friend WithEvents BTN_GPI_00 As Button
     Friend WithEvents Label21 As Label
     Friend WithEvents Label27 As Label
-    Friend WithEvents GpiTextBox As TextBox
     Friend WithEvents BTN_GPI_07 As Button
     Friend WithEvents BTN_GPI_06 As Button
     Friend WithEvents BTN_GPI_07_1 As Button
@@ -19,27 +18,21 @@ Partial Class Form1
     Friend WithEvents BTN_I2C2_01 As Button
     Friend WithEvents BTN_I2C2_00 As Button
     Friend WithEvents Label36 As Label
-    Friend WithEvents I2c2RegisterNumeric As NumericUpDown
+    Friend WithEvents I2c2ReadLengthNumeric As NumericUpDown
     Friend WithEvents Label35 As Label
     Friend WithEvents I2c2DataBox As TextBox
     Friend WithEvents Label34 As Label
-    Friend WithEvents I2c2RadioButton01 As RadioButton
     Friend WithEvents Label37 As Label
     Friend WithEvents TabPage8 As TabPage
-    Friend WithEvents ClockLabel04 As Label
-    Friend WithEvents ClockLabel03 As Label
     Friend WithEvents Label48 As Label
     Friend WithEvents Label47 As Label
-    Friend WithEvents ClockLabel02 As Label
-    Friend WithEvents ClockLabel01 As Label
     Friend WithEvents Label44 As Label
     Friend WithEvents Label43 As Label
-    Friend WithEvents ClockLabel00 As Label
     Friend WithEvents Label41 As Label
     Friend WithEvents Label40 As Label
-    Friend WithEvents ClockLowNumeric As NumericUpDown
+    Friend WithEvents ClockHighWidthNumeric As NumericUpDown
     Friend WithEvents Label39 As Label
-    Friend WithEvents ClockHighNumeric As NumericUpDown
+    Friend WithEvents ClockPeriodNumeric As NumericUpDown
     Friend WithEvents Label38 As Label
     Friend WithEvents Label53 As Label
     Friend WithEvents Label52 As Label
@@ -48,7 +41,7 @@ Partial Class Form1
     Friend WithEvents BTN_CLK_00 As Button
     Friend WithEvents Label42 As Label
     Friend WithEvents Label8 As Label
-    Friend WithEvents GpoValueNumeric As NumericUpDown
+    Friend WithEvents GpoRepeatNumeric As NumericUpDown
     Friend WithEvents BTN_GPO_02 As Button
     Friend WithEvents Label31 As Label
     Friend WithEvents BTN_GPO_D05 As Button
@@ -60,10 +53,6 @@ Partial Class Form1
     Friend WithEvents BTN_GPI_03 As Button
     Friend WithEvents Label49 As Label
     Friend WithEvents BTN_GPI_02 As Button
-    Friend WithEvents GpioCheckBox01 As CheckBox
-    Friend WithEvents GpioCheckBox03 As CheckBox
-    Friend WithEvents GpioCheckBox00 As CheckBox
-    Friend WithEvents GpioCheckBox02 As CheckBox
     Friend WithEvents Tab_UART As TabPage
     Friend WithEvents TabPage10 As TabPage
 End Class

@@ -82,7 +82,7 @@ Partial Public Class Form1
         Dim txt As String
         Dim gpo_code() As Byte
         Dim res() As Byte
-        Dim pin_NUM As Integer
+        Dim bit_width As Integer
         Dim tmp_str() As String
         Dim CMD_STR As String
         Dim max_row As Integer
@@ -95,10 +95,10 @@ Partial Public Class Form1
         ' A False result means nothing is sent and only "Syntax Error" is shown.
         If (DGV_GPO_00_Update() = True) Then
 
-            pin_NUM = GpoPinNumber.Value
+            bit_width = GpoBitWidthNumeric.Value
 
             '半角スペース(\s)で区切る
-            tmp_str = System.Text.RegularExpressions.Regex.Split(GpoPinList.Text, "\s")
+            tmp_str = System.Text.RegularExpressions.Regex.Split(GpoHexInput.Text, "\s")
             ' One pattern byte per space-separated token.
             ReDim gpo_code(0 To tmp_str.Length - 1)
             For ix = 0 To tmp_str.Length - 1
@@ -107,7 +107,7 @@ Partial Public Class Form1
                 gpo_code(ix) = CType("&H" + tmp_str(ix), Byte)
             Next
 
-            CMD_STR = arduin.GPIO(pin_NUM, gpo_code)
+            CMD_STR = arduin.GPIO(bit_width, gpo_code)
             res = I2C_Main(CMD_STR, I2cOutput)
             If (res(0) = RC_PASS_GPIO) Then
                 '復帰時にイベント発生させたくない
@@ -167,7 +167,7 @@ Partial Public Class Form1
         ' The button text holds the pattern state: "OFF" means the next click turns it on.
         If (BTN_GPO_02.Text = "OFF") Then
             KK(0) = 1
-            KK(1) = GpoValueNumeric.Value
+            KK(1) = GpoRepeatNumeric.Value
             BTN_GPO_02.Text = "ON"
         Else
             KK(0) = 0
@@ -218,7 +218,7 @@ Partial Public Class Form1
             req = HEX2BYTE(System.Text.RegularExpressions.Regex.Split(SpiCommandInput.Text, "\s+"))
             If (req.Length <= 0) Then Return
 
-            KK = arduin.SPI_CMD_BYTE(SpiFirstOption.SelectedIndex, SpiSecondOption.SelectedIndex, SpiThirdOption.SelectedIndex, req)
+            KK = arduin.SPI_CMD_BYTE(SpiBitOrderOption.SelectedIndex, SpiClockOption.SelectedIndex, SpiModeOption.SelectedIndex, req)
             CMD_STR = "s"
             ' KK(0) is not sent. The command letter takes its place at the front.
             For ix = 1 To KK.Length - 1
@@ -232,9 +232,9 @@ Partial Public Class Form1
 
     Private Sub RB_I2C2_00_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles I2c2WriteRadio.CheckedChanged
         If (I2c2WriteRadio.Checked = True) Then
-            I2c2RegisterNumeric.Enabled = False
+            I2c2ReadLengthNumeric.Enabled = False
         Else
-            I2c2RegisterNumeric.Enabled = True
+            I2c2ReadLengthNumeric.Enabled = True
         End If
     End Sub
 
@@ -252,10 +252,10 @@ Partial Public Class Form1
         Else
             ' Registers below 16 get a leading zero so the field is always two hex digits. For
             ' example, 10 becomes "0A".
-            If (I2c2RegisterNumeric.Value < 16) Then
-                CMD_STR = "r " + I2c2AddressBox.Text + " " + I2c2DataBox.Text + " 0" + Hex(I2c2RegisterNumeric.Value)
+            If (I2c2ReadLengthNumeric.Value < 16) Then
+                CMD_STR = "r " + I2c2AddressBox.Text + " " + I2c2DataBox.Text + " 0" + Hex(I2c2ReadLengthNumeric.Value)
             Else
-                CMD_STR = "r " + I2c2AddressBox.Text + " " + I2c2DataBox.Text + " " + Hex(I2c2RegisterNumeric.Value)
+                CMD_STR = "r " + I2c2AddressBox.Text + " " + I2c2DataBox.Text + " " + Hex(I2c2ReadLengthNumeric.Value)
             End If
         End If
         I2C_Main(CMD_STR, I2c2OutputBox)
@@ -281,16 +281,16 @@ Partial Public Class Form1
 
 
     '入力した数値を幅に変換
-    Private Sub NUD_CLK_00_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClockHighNumeric.ValueChanged
-        ' Changing ClockLowNumeric.Maximum can clamp its value and raise its ValueChanged. The
-        ' flag stops that nested call.
+    Private Sub NUD_CLK_00_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClockPeriodNumeric.ValueChanged
+        ' Changing ClockHighWidthNumeric.Maximum can clamp its value and raise its ValueChanged.
+        ' The flag stops that nested call.
         If (Me.mask_event <> 0) Then Return
         Me.mask_event = 1
 
         Dim out_val(0 To 3) As String
-        ' Keeps the low count strictly below the high count.
-        ClockLowNumeric.Maximum = (ClockHighNumeric.Value - 1)
-        CAL_WIDTH(CLK_base, CInt(ClockHighNumeric.Value), CInt(ClockLowNumeric.Value), out_val)
+        ' Keeps the high width strictly below the period.
+        ClockHighWidthNumeric.Maximum = (ClockPeriodNumeric.Value - 1)
+        CAL_WIDTH(CLK_base, CInt(ClockPeriodNumeric.Value), CInt(ClockHighWidthNumeric.Value), out_val)
         For ix = 0 To 3
             ClockLabels(ix + 1).Text = out_val(ix)
         Next
@@ -304,12 +304,12 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub NUD_CLK_01_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClockLowNumeric.ValueChanged
+    Private Sub NUD_CLK_01_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClockHighWidthNumeric.ValueChanged
         If (Me.mask_event <> 0) Then Return
         Me.mask_event = 1
 
         Dim out_val(0 To 3) As String
-        CAL_WIDTH(CLK_base, CInt(ClockHighNumeric.Value), CInt(ClockLowNumeric.Value), out_val)
+        CAL_WIDTH(CLK_base, CInt(ClockPeriodNumeric.Value), CInt(ClockHighWidthNumeric.Value), out_val)
         For ix = 0 To 3
             ClockLabels(ix + 1).Text = out_val(ix)
         Next
@@ -353,10 +353,10 @@ Partial Public Class Form1
         If (EN = True) Then
             ' Each count is sent as two bytes, high then low. For example, 1000 becomes 3 and 232.
             ' Values above 65535 overflow the byte.
-            KK(0) = CLng(ClockHighNumeric.Value) \ 256    '大きい桁
-            KK(1) = CDbl(ClockHighNumeric.Value) Mod 256  '小さい桁
-            KK(2) = CLng(ClockLowNumeric.Value) \ 256    '大きい桁
-            KK(3) = CDbl(ClockLowNumeric.Value) Mod 256  '小さい桁
+            KK(0) = CLng(ClockPeriodNumeric.Value) \ 256    '大きい桁
+            KK(1) = CDbl(ClockPeriodNumeric.Value) Mod 256  '小さい桁
+            KK(2) = CLng(ClockHighWidthNumeric.Value) \ 256    '大きい桁
+            KK(3) = CDbl(ClockHighWidthNumeric.Value) Mod 256  '小さい桁
         Else
             ' All-zero timing is the off request, so a reply of RC_PASS_CLK_OFF is expected and
             ' not an error.

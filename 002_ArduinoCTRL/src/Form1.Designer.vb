@@ -36,7 +36,7 @@ Partial Class Form1
         Me.BTN_I2C2_01 = New System.Windows.Forms.Button()
         Me.BTN_I2C2_00 = New System.Windows.Forms.Button()
         Me.Label36 = New System.Windows.Forms.Label()
-        Me.I2c2RegisterNumeric = New System.Windows.Forms.NumericUpDown()
+        Me.I2c2ReadLengthNumeric = New System.Windows.Forms.NumericUpDown()
         Me.Label35 = New System.Windows.Forms.Label()
         Me.I2c2DataBox = New System.Windows.Forms.TextBox()
         Me.Label34 = New System.Windows.Forms.Label()
@@ -87,23 +87,23 @@ Partial Class Form1
         Me.TabPage4 = New System.Windows.Forms.TabPage()
         Me.Label42 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
-        Me.GpoValueNumeric = New System.Windows.Forms.NumericUpDown()
+        Me.GpoRepeatNumeric = New System.Windows.Forms.NumericUpDown()
         Me.BTN_GPO_02 = New System.Windows.Forms.Button()
         Me.GpoTable = New System.Windows.Forms.DataGridView()
-        Me.GpoPinNumber = New System.Windows.Forms.NumericUpDown()
+        Me.GpoBitWidthNumeric = New System.Windows.Forms.NumericUpDown()
         Me.L_GPIOM_0 = New System.Windows.Forms.Label()
         Me.BTN_GPO_00 = New System.Windows.Forms.Button()
         Me.BTN_GPO_01 = New System.Windows.Forms.Button()
         Me.Label17 = New System.Windows.Forms.Label()
-        Me.GpoPinList = New System.Windows.Forms.TextBox()
+        Me.GpoHexInput = New System.Windows.Forms.TextBox()
         Me.Label13 = New System.Windows.Forms.Label()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.TabPage5 = New System.Windows.Forms.TabPage()
-        Me.SpiThirdOption = New System.Windows.Forms.ComboBox()
+        Me.SpiModeOption = New System.Windows.Forms.ComboBox()
         Me.Label20 = New System.Windows.Forms.Label()
-        Me.SpiSecondOption = New System.Windows.Forms.ComboBox()
+        Me.SpiClockOption = New System.Windows.Forms.ComboBox()
         Me.Label19 = New System.Windows.Forms.Label()
-        Me.SpiFirstOption = New System.Windows.Forms.ComboBox()
+        Me.SpiBitOrderOption = New System.Windows.Forms.ComboBox()
         Me.Label16 = New System.Windows.Forms.Label()
         Me.BTN_SPI_00 = New System.Windows.Forms.Button()
         Me.BTN_SPI_01 = New System.Windows.Forms.Button()
@@ -128,9 +128,9 @@ Partial Class Form1
         Me.L_CLK_00 = New System.Windows.Forms.Label()
         Me.Label41 = New System.Windows.Forms.Label()
         Me.Label40 = New System.Windows.Forms.Label()
-        Me.ClockLowNumeric = New System.Windows.Forms.NumericUpDown()
+        Me.ClockHighWidthNumeric = New System.Windows.Forms.NumericUpDown()
         Me.Label39 = New System.Windows.Forms.Label()
-        Me.ClockHighNumeric = New System.Windows.Forms.NumericUpDown()
+        Me.ClockPeriodNumeric = New System.Windows.Forms.NumericUpDown()
         Me.Label38 = New System.Windows.Forms.Label()
         Me.Tab_UART = New System.Windows.Forms.TabPage()
         Me.BTN_UART_00 = New System.Windows.Forms.Button()
@@ -167,16 +167,16 @@ Partial Class Form1
         Me.TabPage1.SuspendLayout()
         Me.TabPage3.SuspendLayout()
         Me.TabPage7.SuspendLayout()
-        CType(Me.I2c2RegisterNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.I2c2ReadLengthNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TabPage2.SuspendLayout()
         Me.TabPage4.SuspendLayout()
-        CType(Me.GpoValueNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GpoRepeatNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GpoTable, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GpoPinNumber, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GpoBitWidthNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TabPage5.SuspendLayout()
         Me.TabPage8.SuspendLayout()
-        CType(Me.ClockLowNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ClockHighNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ClockHighWidthNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ClockPeriodNumeric, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Tab_UART.SuspendLayout()
         CType(Me.NUD_UART_00, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Tab_LOG.SuspendLayout()
@@ -385,7 +385,7 @@ Partial Class Form1
         Me.TabPage7.Controls.Add(Me.BTN_I2C2_01)
         Me.TabPage7.Controls.Add(Me.BTN_I2C2_00)
         Me.TabPage7.Controls.Add(Me.Label36)
-        Me.TabPage7.Controls.Add(Me.I2c2RegisterNumeric)
+        Me.TabPage7.Controls.Add(Me.I2c2ReadLengthNumeric)
         Me.TabPage7.Controls.Add(Me.Label35)
         Me.TabPage7.Controls.Add(Me.I2c2DataBox)
         Me.TabPage7.Controls.Add(Me.Label34)
@@ -471,15 +471,15 @@ Partial Class Form1
         Me.Label36.Size = New System.Drawing.Size(97, 12)
         Me.Label36.TabIndex = 9
         Me.Label36.Text = "Read Data Length"
-        'I2c2RegisterNumeric
-        Me.I2c2RegisterNumeric.Location = New System.Drawing.Point(116, 68)
-        Me.I2c2RegisterNumeric.Margin = New System.Windows.Forms.Padding(2)
-        Me.I2c2RegisterNumeric.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
-        Me.I2c2RegisterNumeric.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
-        Me.I2c2RegisterNumeric.Name = "I2c2RegisterNumeric"
-        Me.I2c2RegisterNumeric.Size = New System.Drawing.Size(51, 19)
-        Me.I2c2RegisterNumeric.TabIndex = 8
-        Me.I2c2RegisterNumeric.Value = New Decimal(New Integer() {1, 0, 0, 0})
+        'I2c2ReadLengthNumeric
+        Me.I2c2ReadLengthNumeric.Location = New System.Drawing.Point(116, 68)
+        Me.I2c2ReadLengthNumeric.Margin = New System.Windows.Forms.Padding(2)
+        Me.I2c2ReadLengthNumeric.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
+        Me.I2c2ReadLengthNumeric.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.I2c2ReadLengthNumeric.Name = "I2c2ReadLengthNumeric"
+        Me.I2c2ReadLengthNumeric.Size = New System.Drawing.Size(51, 19)
+        Me.I2c2ReadLengthNumeric.TabIndex = 8
+        Me.I2c2ReadLengthNumeric.Value = New Decimal(New Integer() {1, 0, 0, 0})
         'Label35
         Me.Label35.AutoSize = True
         Me.Label35.Location = New System.Drawing.Point(4, 49)
@@ -923,15 +923,15 @@ Partial Class Form1
         Me.TabPage4.BackColor = System.Drawing.SystemColors.Control
         Me.TabPage4.Controls.Add(Me.Label42)
         Me.TabPage4.Controls.Add(Me.Label8)
-        Me.TabPage4.Controls.Add(Me.GpoValueNumeric)
+        Me.TabPage4.Controls.Add(Me.GpoRepeatNumeric)
         Me.TabPage4.Controls.Add(Me.BTN_GPO_02)
         Me.TabPage4.Controls.Add(Me.GpoTable)
-        Me.TabPage4.Controls.Add(Me.GpoPinNumber)
+        Me.TabPage4.Controls.Add(Me.GpoBitWidthNumeric)
         Me.TabPage4.Controls.Add(Me.L_GPIOM_0)
         Me.TabPage4.Controls.Add(Me.BTN_GPO_00)
         Me.TabPage4.Controls.Add(Me.BTN_GPO_01)
         Me.TabPage4.Controls.Add(Me.Label17)
-        Me.TabPage4.Controls.Add(Me.GpoPinList)
+        Me.TabPage4.Controls.Add(Me.GpoHexInput)
         Me.TabPage4.Controls.Add(Me.Label13)
         Me.TabPage4.Controls.Add(Me.Label12)
         Me.TabPage4.Location = New System.Drawing.Point(4, 22)
@@ -959,14 +959,14 @@ Partial Class Form1
         Me.Label8.Size = New System.Drawing.Size(106, 12)
         Me.Label8.TabIndex = 17
         Me.Label8.Text = "Repeat GPO Output"
-        'GpoValueNumeric
-        Me.GpoValueNumeric.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.GpoValueNumeric.Location = New System.Drawing.Point(114, 276)
-        Me.GpoValueNumeric.Margin = New System.Windows.Forms.Padding(2)
-        Me.GpoValueNumeric.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
-        Me.GpoValueNumeric.Name = "GpoValueNumeric"
-        Me.GpoValueNumeric.Size = New System.Drawing.Size(58, 19)
-        Me.GpoValueNumeric.TabIndex = 16
+        'GpoRepeatNumeric
+        Me.GpoRepeatNumeric.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.GpoRepeatNumeric.Location = New System.Drawing.Point(114, 276)
+        Me.GpoRepeatNumeric.Margin = New System.Windows.Forms.Padding(2)
+        Me.GpoRepeatNumeric.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
+        Me.GpoRepeatNumeric.Name = "GpoRepeatNumeric"
+        Me.GpoRepeatNumeric.Size = New System.Drawing.Size(58, 19)
+        Me.GpoRepeatNumeric.TabIndex = 16
         'BTN_GPO_02
         Me.BTN_GPO_02.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.BTN_GPO_02.Location = New System.Drawing.Point(454, 273)
@@ -990,14 +990,14 @@ Partial Class Form1
         Me.GpoTable.RowTemplate.Height = 24
         Me.GpoTable.Size = New System.Drawing.Size(506, 193)
         Me.GpoTable.TabIndex = 14
-        'GpoPinNumber
-        Me.GpoPinNumber.Location = New System.Drawing.Point(57, 6)
-        Me.GpoPinNumber.Margin = New System.Windows.Forms.Padding(2)
-        Me.GpoPinNumber.Maximum = New Decimal(New Integer() {1023, 0, 0, 0})
-        Me.GpoPinNumber.Name = "GpoPinNumber"
-        Me.GpoPinNumber.Size = New System.Drawing.Size(58, 19)
-        Me.GpoPinNumber.TabIndex = 13
-        Me.GpoPinNumber.Value = New Decimal(New Integer() {1, 0, 0, 0})
+        'GpoBitWidthNumeric
+        Me.GpoBitWidthNumeric.Location = New System.Drawing.Point(57, 6)
+        Me.GpoBitWidthNumeric.Margin = New System.Windows.Forms.Padding(2)
+        Me.GpoBitWidthNumeric.Maximum = New Decimal(New Integer() {1023, 0, 0, 0})
+        Me.GpoBitWidthNumeric.Name = "GpoBitWidthNumeric"
+        Me.GpoBitWidthNumeric.Size = New System.Drawing.Size(58, 19)
+        Me.GpoBitWidthNumeric.TabIndex = 13
+        Me.GpoBitWidthNumeric.Value = New Decimal(New Integer() {1, 0, 0, 0})
         'L_GPIOM_0
         Me.L_GPIOM_0.AutoSize = True
         Me.L_GPIOM_0.Location = New System.Drawing.Point(119, 6)
@@ -1032,17 +1032,17 @@ Partial Class Form1
         Me.Label17.Size = New System.Drawing.Size(52, 12)
         Me.Label17.TabIndex = 8
         Me.Label17.Text = "Bit Width"
-        'GpoPinList
-        Me.GpoPinList.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        'GpoHexInput
+        Me.GpoHexInput.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.GpoPinList.Location = New System.Drawing.Point(4, 41)
-        Me.GpoPinList.Margin = New System.Windows.Forms.Padding(2)
-        Me.GpoPinList.Name = "GpoPinList"
-        Me.GpoPinList.ScrollBars = System.Windows.Forms.ScrollBars.Horizontal
-        Me.GpoPinList.Size = New System.Drawing.Size(506, 19)
-        Me.GpoPinList.TabIndex = 6
-        Me.GpoPinList.Text = "00 00 00"
-        Me.GpoPinList.WordWrap = False
+        Me.GpoHexInput.Location = New System.Drawing.Point(4, 41)
+        Me.GpoHexInput.Margin = New System.Windows.Forms.Padding(2)
+        Me.GpoHexInput.Name = "GpoHexInput"
+        Me.GpoHexInput.ScrollBars = System.Windows.Forms.ScrollBars.Horizontal
+        Me.GpoHexInput.Size = New System.Drawing.Size(506, 19)
+        Me.GpoHexInput.TabIndex = 6
+        Me.GpoHexInput.Text = "00 00 00"
+        Me.GpoHexInput.WordWrap = False
         'Label13
         Me.Label13.AutoSize = True
         Me.Label13.Location = New System.Drawing.Point(2, 62)
@@ -1061,11 +1061,11 @@ Partial Class Form1
         Me.Label12.Text = "Input (HEX, divided by Space)"
         'TabPage5
         Me.TabPage5.BackColor = System.Drawing.SystemColors.Control
-        Me.TabPage5.Controls.Add(Me.SpiThirdOption)
+        Me.TabPage5.Controls.Add(Me.SpiModeOption)
         Me.TabPage5.Controls.Add(Me.Label20)
-        Me.TabPage5.Controls.Add(Me.SpiSecondOption)
+        Me.TabPage5.Controls.Add(Me.SpiClockOption)
         Me.TabPage5.Controls.Add(Me.Label19)
-        Me.TabPage5.Controls.Add(Me.SpiFirstOption)
+        Me.TabPage5.Controls.Add(Me.SpiBitOrderOption)
         Me.TabPage5.Controls.Add(Me.Label16)
         Me.TabPage5.Controls.Add(Me.BTN_SPI_00)
         Me.TabPage5.Controls.Add(Me.BTN_SPI_01)
@@ -1079,15 +1079,15 @@ Partial Class Form1
         Me.TabPage5.Size = New System.Drawing.Size(514, 296)
         Me.TabPage5.TabIndex = 4
         Me.TabPage5.Text = "SPI"
-        'SpiThirdOption
-        Me.SpiThirdOption.FormattingEnabled = True
-        Me.SpiThirdOption.Items.AddRange(New Object() {"Mode 0", "Mode 1", "Mode 2", "Mode 3"})
-        Me.SpiThirdOption.Location = New System.Drawing.Point(88, 54)
-        Me.SpiThirdOption.Margin = New System.Windows.Forms.Padding(2)
-        Me.SpiThirdOption.Name = "SpiThirdOption"
-        Me.SpiThirdOption.Size = New System.Drawing.Size(74, 20)
-        Me.SpiThirdOption.TabIndex = 11
-        Me.SpiThirdOption.Text = "Mode 0"
+        'SpiModeOption
+        Me.SpiModeOption.FormattingEnabled = True
+        Me.SpiModeOption.Items.AddRange(New Object() {"Mode 0", "Mode 1", "Mode 2", "Mode 3"})
+        Me.SpiModeOption.Location = New System.Drawing.Point(88, 54)
+        Me.SpiModeOption.Margin = New System.Windows.Forms.Padding(2)
+        Me.SpiModeOption.Name = "SpiModeOption"
+        Me.SpiModeOption.Size = New System.Drawing.Size(74, 20)
+        Me.SpiModeOption.TabIndex = 11
+        Me.SpiModeOption.Text = "Mode 0"
         'Label20
         Me.Label20.AutoSize = True
         Me.Label20.Location = New System.Drawing.Point(6, 57)
@@ -1095,13 +1095,13 @@ Partial Class Form1
         Me.Label20.Size = New System.Drawing.Size(53, 12)
         Me.Label20.TabIndex = 10
         Me.Label20.Text = "SPI Mode"
-        'SpiSecondOption
-        Me.SpiSecondOption.FormattingEnabled = True
-        Me.SpiSecondOption.Location = New System.Drawing.Point(88, 32)
-        Me.SpiSecondOption.Margin = New System.Windows.Forms.Padding(2)
-        Me.SpiSecondOption.Name = "SpiSecondOption"
-        Me.SpiSecondOption.Size = New System.Drawing.Size(74, 20)
-        Me.SpiSecondOption.TabIndex = 9
+        'SpiClockOption
+        Me.SpiClockOption.FormattingEnabled = True
+        Me.SpiClockOption.Location = New System.Drawing.Point(88, 32)
+        Me.SpiClockOption.Margin = New System.Windows.Forms.Padding(2)
+        Me.SpiClockOption.Name = "SpiClockOption"
+        Me.SpiClockOption.Size = New System.Drawing.Size(74, 20)
+        Me.SpiClockOption.TabIndex = 9
         'Label19
         Me.Label19.AutoSize = True
         Me.Label19.Location = New System.Drawing.Point(6, 34)
@@ -1109,15 +1109,15 @@ Partial Class Form1
         Me.Label19.Size = New System.Drawing.Size(34, 12)
         Me.Label19.TabIndex = 8
         Me.Label19.Text = "Clock"
-        'SpiFirstOption
-        Me.SpiFirstOption.FormattingEnabled = True
-        Me.SpiFirstOption.Items.AddRange(New Object() {"MSB First", "LSB First"})
-        Me.SpiFirstOption.Location = New System.Drawing.Point(88, 10)
-        Me.SpiFirstOption.Margin = New System.Windows.Forms.Padding(2)
-        Me.SpiFirstOption.Name = "SpiFirstOption"
-        Me.SpiFirstOption.Size = New System.Drawing.Size(74, 20)
-        Me.SpiFirstOption.TabIndex = 7
-        Me.SpiFirstOption.Text = "MSB First"
+        'SpiBitOrderOption
+        Me.SpiBitOrderOption.FormattingEnabled = True
+        Me.SpiBitOrderOption.Items.AddRange(New Object() {"MSB First", "LSB First"})
+        Me.SpiBitOrderOption.Location = New System.Drawing.Point(88, 10)
+        Me.SpiBitOrderOption.Margin = New System.Windows.Forms.Padding(2)
+        Me.SpiBitOrderOption.Name = "SpiBitOrderOption"
+        Me.SpiBitOrderOption.Size = New System.Drawing.Size(74, 20)
+        Me.SpiBitOrderOption.TabIndex = 7
+        Me.SpiBitOrderOption.Text = "MSB First"
         'Label16
         Me.Label16.AutoSize = True
         Me.Label16.Location = New System.Drawing.Point(6, 12)
@@ -1190,9 +1190,9 @@ Partial Class Form1
         Me.TabPage8.Controls.Add(Me.L_CLK_00)
         Me.TabPage8.Controls.Add(Me.Label41)
         Me.TabPage8.Controls.Add(Me.Label40)
-        Me.TabPage8.Controls.Add(Me.ClockLowNumeric)
+        Me.TabPage8.Controls.Add(Me.ClockHighWidthNumeric)
         Me.TabPage8.Controls.Add(Me.Label39)
-        Me.TabPage8.Controls.Add(Me.ClockHighNumeric)
+        Me.TabPage8.Controls.Add(Me.ClockPeriodNumeric)
         Me.TabPage8.Controls.Add(Me.Label38)
         Me.TabPage8.Location = New System.Drawing.Point(4, 22)
         Me.TabPage8.Margin = New System.Windows.Forms.Padding(2)
@@ -1316,15 +1316,15 @@ Partial Class Form1
         Me.Label40.Size = New System.Drawing.Size(11, 12)
         Me.Label40.TabIndex = 11
         Me.Label40.Text = "x"
-        'ClockLowNumeric
-        Me.ClockLowNumeric.Location = New System.Drawing.Point(71, 59)
-        Me.ClockLowNumeric.Margin = New System.Windows.Forms.Padding(2)
-        Me.ClockLowNumeric.Maximum = New Decimal(New Integer() {65534, 0, 0, 0})
-        Me.ClockLowNumeric.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
-        Me.ClockLowNumeric.Name = "ClockLowNumeric"
-        Me.ClockLowNumeric.Size = New System.Drawing.Size(90, 19)
-        Me.ClockLowNumeric.TabIndex = 10
-        Me.ClockLowNumeric.Value = New Decimal(New Integer() {1, 0, 0, 0})
+        'ClockHighWidthNumeric
+        Me.ClockHighWidthNumeric.Location = New System.Drawing.Point(71, 59)
+        Me.ClockHighWidthNumeric.Margin = New System.Windows.Forms.Padding(2)
+        Me.ClockHighWidthNumeric.Maximum = New Decimal(New Integer() {65534, 0, 0, 0})
+        Me.ClockHighWidthNumeric.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.ClockHighWidthNumeric.Name = "ClockHighWidthNumeric"
+        Me.ClockHighWidthNumeric.Size = New System.Drawing.Size(90, 19)
+        Me.ClockHighWidthNumeric.TabIndex = 10
+        Me.ClockHighWidthNumeric.Value = New Decimal(New Integer() {1, 0, 0, 0})
         'Label39
         Me.Label39.AutoSize = True
         Me.Label39.Location = New System.Drawing.Point(5, 61)
@@ -1332,15 +1332,15 @@ Partial Class Form1
         Me.Label39.Size = New System.Drawing.Size(62, 12)
         Me.Label39.TabIndex = 9
         Me.Label39.Text = "High Width:"
-        'ClockHighNumeric
-        Me.ClockHighNumeric.Location = New System.Drawing.Point(71, 38)
-        Me.ClockHighNumeric.Margin = New System.Windows.Forms.Padding(2)
-        Me.ClockHighNumeric.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.ClockHighNumeric.Minimum = New Decimal(New Integer() {2, 0, 0, 0})
-        Me.ClockHighNumeric.Name = "ClockHighNumeric"
-        Me.ClockHighNumeric.Size = New System.Drawing.Size(90, 19)
-        Me.ClockHighNumeric.TabIndex = 8
-        Me.ClockHighNumeric.Value = New Decimal(New Integer() {2, 0, 0, 0})
+        'ClockPeriodNumeric
+        Me.ClockPeriodNumeric.Location = New System.Drawing.Point(71, 38)
+        Me.ClockPeriodNumeric.Margin = New System.Windows.Forms.Padding(2)
+        Me.ClockPeriodNumeric.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
+        Me.ClockPeriodNumeric.Minimum = New Decimal(New Integer() {2, 0, 0, 0})
+        Me.ClockPeriodNumeric.Name = "ClockPeriodNumeric"
+        Me.ClockPeriodNumeric.Size = New System.Drawing.Size(90, 19)
+        Me.ClockPeriodNumeric.TabIndex = 8
+        Me.ClockPeriodNumeric.Value = New Decimal(New Integer() {2, 0, 0, 0})
         'Label38
         Me.Label38.AutoSize = True
         Me.Label38.Location = New System.Drawing.Point(5, 40)
@@ -1636,20 +1636,20 @@ Partial Class Form1
         Me.TabPage3.PerformLayout()
         Me.TabPage7.ResumeLayout(False)
         Me.TabPage7.PerformLayout()
-        CType(Me.I2c2RegisterNumeric, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.I2c2ReadLengthNumeric, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabPage2.ResumeLayout(False)
         Me.TabPage2.PerformLayout()
         Me.TabPage4.ResumeLayout(False)
         Me.TabPage4.PerformLayout()
-        CType(Me.GpoValueNumeric, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GpoRepeatNumeric, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GpoTable, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GpoPinNumber, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GpoBitWidthNumeric, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabPage5.ResumeLayout(False)
         Me.TabPage5.PerformLayout()
         Me.TabPage8.ResumeLayout(False)
         Me.TabPage8.PerformLayout()
-        CType(Me.ClockLowNumeric, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ClockHighNumeric, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ClockHighWidthNumeric, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ClockPeriodNumeric, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Tab_UART.ResumeLayout(False)
         Me.Tab_UART.PerformLayout()
         CType(Me.NUD_UART_00, System.ComponentModel.ISupportInitialize).EndInit()

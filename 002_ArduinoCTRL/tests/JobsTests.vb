@@ -28,7 +28,7 @@ Public Class JobsTests
             Rig.Click(f.BTN_I2C2_00)
             f.RB_I2C2_01.Checked = True
             f.I2c2DataBox.Text = "20"
-            f.I2c2RegisterNumeric.Value = 2
+            f.I2c2ReadLengthNumeric.Value = 2
             Rig.Click(f.BTN_I2C2_00)
             Rig.Click(f.BTN_I2C2_02)
             Rig.Click(f.BTN_I2C2_03)
@@ -62,13 +62,13 @@ Public Class JobsTests
     Public Sub PatternTextAndBitGridFollowEachOther()
         Using rig As New Rig()
             Dim f As Form1 = rig.Form
-            Rig.Enter(f.GpoPinList, "05 a0")
-            Assert.Equal("05 A0", f.GpoPinList.Text)
+            Rig.Enter(f.GpoHexInput, "05 a0")
+            Assert.Equal("05 A0", f.GpoHexInput.Text)
             Assert.Equal({"05", "Z", "Z", "0", "1", "0", "1"}, Rig.Column(f.GpoTable, 1, Enumerable.Range(0, 7)))
             f.GpoTable.Rows(1).Cells(1).Value = "1"
-            Assert.Equal("A5 A0", f.GpoPinList.Text)
+            Assert.Equal("A5 A0", f.GpoHexInput.Text)
             Rig.Click(f.BTN_GPO_00)
-            Assert.Equal("00 00 00", f.GpoPinList.Text)
+            Assert.Equal("00 00 00", f.GpoHexInput.Text)
         End Using
     End Sub
 
@@ -76,8 +76,8 @@ Public Class JobsTests
     Public Sub PatternRunFillsReadBackRowsAndRepeatFollowsTheAnswer()
         Using rig As New Rig()
             Dim f As Form1 = rig.Form
-            f.GpoPinList.Text = "05 A0"
-            f.GpoPinNumber.Value = 100
+            f.GpoHexInput.Text = "05 A0"
+            f.GpoBitWidthNumeric.Value = 100
             Rig.Click(f.BTN_GPO_01)
             Assert.Contains("> g 00 64 05 A0", f.I2cOutput.Text)
             Assert.Equal({"0", "0", "0", "1", "0", "1", "0", "1023"}, Rig.Column(f.GpoTable, 1, Enumerable.Range(8, 8)))
@@ -94,9 +94,9 @@ Public Class JobsTests
     Public Sub SpiBytesComeBackAsHex()
         Using rig As New Rig()
             Dim f As Form1 = rig.Form
-            f.SpiFirstOption.SelectedIndex = 1
-            f.SpiSecondOption.SelectedIndex = 2
-            f.SpiThirdOption.SelectedIndex = 3
+            f.SpiBitOrderOption.SelectedIndex = 1
+            f.SpiClockOption.SelectedIndex = 2
+            f.SpiModeOption.SelectedIndex = 3
             Rig.Enter(f.SpiCommandInput, "12 ab 5")
             Assert.Equal({"> s 2B 12 AB 05", "12 AB 05 ", ""}, Rig.Lines(f.SpiResponseOutput))
             Rig.Click(f.BTN_SPI_00)
@@ -109,12 +109,12 @@ Public Class JobsTests
     Public Sub ClockCountsGiveWidthsAndChangesAreSentWhileOn()
         Using rig As New Rig("--board arduino")
             Dim f As Form1 = rig.Form
-            f.ClockHighNumeric.Value = 320
-            f.ClockLowNumeric.Value = 80
+            f.ClockPeriodNumeric.Value = 320
+            f.ClockHighWidthNumeric.Value = 80
             Assert.Equal({"16", "20.000 us", "5.000 us", "50.000 kHz", "0.250"}, {f.L_CLK_00.Text, f.L_CLK_01.Text, f.L_CLK_02.Text, f.L_CLK_03.Text, f.L_CLK_04.Text})
             Rig.Click(f.BTN_CLK_00)
             Assert.Equal("ON", f.BTN_CLK_00.Text)
-            f.ClockLowNumeric.Value = 160
+            f.ClockHighWidthNumeric.Value = 160
             Assert.Equal("0.500", f.L_CLK_04.Text)
             Assert.Contains("> c 01 40 00 A0" & vbCrLf & "Clock starts.", f.I2cOutput.Text)
             Rig.Click(f.BTN_CLK_00)

@@ -35,7 +35,7 @@ Public Class StartFailureTests
     Public Sub ArduinoFillsSpiListFromItsOwnClock()
         Using rig As New Rig("--board arduino")
             Assert.Equal("Arduino (Sketch: 11)", rig.Form.StatusLabel.Text)
-            Assert.Equal("8000kHz", rig.Form.SpiSecondOption.Items(0))
+            Assert.Equal("8000kHz", rig.Form.SpiClockOption.Items(0))
             Assert.Equal("16", rig.Form.L_CLK_00.Text)
             Assert.Equal("5.0", rig.Form.TB_GPI_00.Text)
             Assert.False(rig.Form.BTN_LOG_00.Enabled)
