@@ -480,7 +480,7 @@ Partial Public Class Form1
             trgBTN.Text = "HIGH"
         End If
     End Sub
-    Private Sub TB_GPO_00_TextChanged(sender As Object, e As KeyPressEventArgs) Handles TB_GPO_00.KeyPress
+    Private Sub TB_GPO_00_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TB_GPO_00.KeyPress
         If e.KeyChar = ChrW(Keys.Return) AndAlso (TB_GPO_00.Text <> "") Then
             e.Handled = True
             e.KeyChar = Chr(0)
@@ -568,7 +568,7 @@ Partial Public Class Form1
         End If
 
     End Function
-    Private Sub DGV_GPO_00_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV_GPO_00.CellValueChanged
+    Private Sub DGV_GPO_00_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles DGV_GPO_00.CellValueChanged
         If mask_event = 0 Then
             ' Columns minus the Item column equals the number of pattern bytes.
             Dim max_column As Integer = (Me.DGV_GPO_00.Columns.Count) - 1

@@ -90,7 +90,7 @@ Partial Public Class Form1
 
         If DGV_GPO_00_Update() = True Then
             Dim ARD_GP() As Byte
-            Dim turn_on As Integer = NUD_GPO_00.Value
+            Dim bit_width As Integer = NUD_GPO_00.Value
             Dim pLine() As String = System.Text.RegularExpressions.Regex.Split(TB_GPO_00.Text, "\s")
             ReDim ARD_GP(pLine.Length - 1)
 
@@ -99,7 +99,7 @@ Partial Public Class Form1
                 ARD_GP(i) = "&H" + pLine(i)
             Next
 
-            Dim RT_ARD() As Byte = GPIO(turn_on, ARD_GP)
+            Dim RT_ARD() As Byte = GPIO(bit_width, ARD_GP)
 
             If RT_ARD(0) = RC_PASS_GPIO Then
 
@@ -187,7 +187,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TB_SPI_00_TextChanged(sender As Object, e As KeyPressEventArgs) Handles TB_SPI_00.KeyPress
+    Private Sub TB_SPI_00_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TB_SPI_00.KeyPress
 
         If e.KeyChar = ChrW(Keys.Enter) Then
 
@@ -378,7 +378,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TB_UART_00_TextChanged(sender As Object, e As KeyPressEventArgs) Handles TB_UART_00.KeyPress
+    Private Sub TB_UART_00_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TB_UART_00.KeyPress
 
         If e.KeyChar = ChrW(Keys.Enter) Then
 
@@ -389,19 +389,19 @@ Partial Public Class Form1
                 Dim TX_BYTE() As Byte = HEX2BYTE(System.Text.RegularExpressions.Regex.Split(TB_UART_00.Text, "\s+"))
 
                 If TX_BYTE.Length > 0 Then
-                    Dim RT_SPI() As Byte = UART_Send(CB_UART_00.SelectedIndex, CB_UART_01.SelectedIndex, NUD_UART_00.Value, TX_BYTE)
-                    If RT_SPI(0) = RC_PASS Then
+                    Dim RT_UART() As Byte = UART_Send(CB_UART_00.SelectedIndex, CB_UART_01.SelectedIndex, NUD_UART_00.Value, TX_BYTE)
+                    If RT_UART(0) = RC_PASS Then
                         ' A reply with only the status byte carries no data, so just success is
                         ' reported.
-                        If RT_SPI.Length = 1 Then
+                        If RT_UART.Length = 1 Then
                             TB_UART_01.AppendText("Succeeded")
                         Else
                             Dim i As Integer
-                            For i = 1 To RT_SPI.Length - 1
-                                If RT_SPI(i) < 16 Then
-                                    TB_UART_01.AppendText("0" + Hex(RT_SPI(i)) + " ")
+                            For i = 1 To RT_UART.Length - 1
+                                If RT_UART(i) < 16 Then
+                                    TB_UART_01.AppendText("0" + Hex(RT_UART(i)) + " ")
                                 Else
-                                    TB_UART_01.AppendText(Hex(RT_SPI(i)) + " ")
+                                    TB_UART_01.AppendText(Hex(RT_UART(i)) + " ")
                                 End If
                             Next
                         End If
@@ -417,7 +417,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub BTN_LG_00_Click(sender As Object, e As EventArgs) Handles BTN_LOG_00.Click
+    Private Sub BTN_LOG_00_Click(sender As Object, e As EventArgs) Handles BTN_LOG_00.Click
         lgFORM.Show()
     End Sub
 

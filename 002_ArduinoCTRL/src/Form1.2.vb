@@ -678,9 +678,9 @@ Next_Move:
     End Sub
 
     ''' <summary>
-    ''' Handles KeyPress despite its name. Only Enter on a non-empty box reparses.
+    ''' Only Enter on a non-empty box reparses.
     ''' </summary>
-    Private Sub TB_GPO_00_TextChanged(sender As Object, e As KeyPressEventArgs) Handles GpoHexInput.KeyPress
+    Private Sub GpoHexInput_KeyPress(sender As Object, e As KeyPressEventArgs) Handles GpoHexInput.KeyPress
         '   Handles "MCU Code" -> Hex String to Hex Values
         '   Can handle one to many digits corresponding to bit output
 
@@ -799,7 +799,7 @@ Next_Move:
         End If
     End Function
 
-    Private Sub DGV_GPO_00_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GpoTable.CellValueChanged
+    Private Sub GpoTable_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles GpoTable.CellValueChanged
         '      DataGrid Change Triggers an update to GpoHexInput
         '      Variables
         Dim byte_out() As Byte

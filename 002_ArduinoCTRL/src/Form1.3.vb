@@ -201,7 +201,7 @@ Partial Public Class Form1
         SpiTextBoxes(idx).Clear()
     End Sub
 
-    Private Sub TB_SPI_00_TextChanged(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles SpiCommandInput.KeyPress
+    Private Sub SpiCommandInput_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles SpiCommandInput.KeyPress
         Dim req() As Byte
         Dim CMD_STR As String
         Dim KK() As Byte
@@ -230,7 +230,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub RB_I2C2_00_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles I2c2WriteRadio.CheckedChanged
+    Private Sub I2c2WriteRadio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles I2c2WriteRadio.CheckedChanged
         If (I2c2WriteRadio.Checked = True) Then
             I2c2ReadLengthNumeric.Enabled = False
         Else
@@ -250,7 +250,7 @@ Partial Public Class Form1
         If (I2c2WriteRadio.Checked = True) Then
             CMD_STR = "w " + I2c2AddressBox.Text + " " + I2c2DataBox.Text
         Else
-            ' Registers below 16 get a leading zero so the field is always two hex digits. For
+            ' Read lengths below 16 get a leading zero so the field is always two hex digits. For
             ' example, 10 becomes "0A".
             If (I2c2ReadLengthNumeric.Value < 16) Then
                 CMD_STR = "r " + I2c2AddressBox.Text + " " + I2c2DataBox.Text + " 0" + Hex(I2c2ReadLengthNumeric.Value)
@@ -281,7 +281,7 @@ Partial Public Class Form1
 
 
     '入力した数値を幅に変換
-    Private Sub NUD_CLK_00_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClockPeriodNumeric.ValueChanged
+    Private Sub ClockPeriodNumeric_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClockPeriodNumeric.ValueChanged
         ' Changing ClockHighWidthNumeric.Maximum can clamp its value and raise its ValueChanged.
         ' The flag stops that nested call.
         If (Me.mask_event <> 0) Then Return
@@ -304,7 +304,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub NUD_CLK_01_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClockHighWidthNumeric.ValueChanged
+    Private Sub ClockHighWidthNumeric_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClockHighWidthNumeric.ValueChanged
         If (Me.mask_event <> 0) Then Return
         Me.mask_event = 1
 
@@ -391,7 +391,7 @@ Partial Public Class Form1
         TB_UART_00.Clear()
     End Sub
 
-    Private Sub TB_UART_00_TextChanged(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TB_UART_00.KeyPress
+    Private Sub TB_UART_00_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TB_UART_00.KeyPress
         Dim req() As Byte
         Dim CMD_STR As String
         Dim KK() As Byte
@@ -417,7 +417,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub BTN_LG_00_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_LOG_00.Click
+    Private Sub BTN_LOG_00_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_LOG_00.Click
         lgFORM.Show()
     End Sub
 
