@@ -344,16 +344,16 @@ Partial Public Class Form1
                 Dim cnt1 As Integer
                 ' The sample count is big-endian in bytes 1 and 2, so 01 02 gives 258. The reply
                 ' must hold 3 + 5 × count bytes.
-                Dim time_sample As Integer = (msgIN(1) * 2 ^ 8) + msgIN(2)
+                Dim log_size As Integer = (msgIN(1) * 2 ^ 8) + msgIN(2)
                 Dim time_us As Double
                 Dim strIO As String
 
                 ' A count of zero is the reply to starting a log, not an empty log.
-                If time_sample = 0 Then
+                If log_size = 0 Then
                     TB_OUT.AppendText("Start Logging" & vbCrLf)
                     Exit Sub
                 End If
-                For cnt1 = 0 To (time_sample - 1)
+                For cnt1 = 0 To (log_size - 1)
                     strIO = ""
                     ' Each log record is 5 bytes starting at index 3: a 4-byte big-endian counter,
                     ' then a pin byte. The counter is divided by 4, so a raw 00 00 01 00 (256)
@@ -437,7 +437,7 @@ Partial Public Class Form1
     Private Sub BTN_I2C_04_Click(sender As Object, e As EventArgs) Handles BTN_I2C_04.Click
         Dim i As Integer
         Dim command As String = ""
-        Dim help As String = ""
+        Dim MasterCMD As String = ""
         Dim SR_TB02 As StringReader
 
         SR_TB02 = New StringReader(TB_I2C_02.Text)                                      '--- Read the string from Msg Box
@@ -448,13 +448,13 @@ Partial Public Class Form1
         Else
             ' The first line is held back so that continuation lines can be appended before it is
             ' sent.
-            help = SR_TB02.ReadLine()                                                   '--- Read 1 line
+            MasterCMD = SR_TB02.ReadLine()                                              '--- Read 1 line
             While SR_TB02.Peek > -1
                 command = SR_TB02.ReadLine()                                            '--- Read 1 line
                 ' Lines starting with + continue the previous command and are joined to it with a
                 ' space, the + included. For example, "W 50" followed by "+01" sends "W 50 +01".
                 While Regex.IsMatch(command, "^\+")
-                    help &= " " & command
+                    MasterCMD &= " " & command
                     If SR_TB02.Peek > -1 Then
                         command = SR_TB02.ReadLine()
                     Else
@@ -463,11 +463,11 @@ Partial Public Class Form1
                         command = "// EOF"
                     End If
                 End While
-                If CK_NOT_COMMOUT(help) Then I2C_Main(help, Me.TB_I2C_03)
-                help = command
+                If CK_NOT_COMMOUT(MasterCMD) Then I2C_Main(MasterCMD, Me.TB_I2C_03)
+                MasterCMD = command
             End While
         End If
-        If CK_NOT_COMMOUT(help) Then I2C_Main(help, Me.TB_I2C_03)
+        If CK_NOT_COMMOUT(MasterCMD) Then I2C_Main(MasterCMD, Me.TB_I2C_03)
         ' A lost port has disabled the form mid-script, and the buttons stay off with it.
         For i = 0 To (i2cBTN.Length - 1)
             i2cBTN(i).Enabled = Me.SerialPort1.IsOpen

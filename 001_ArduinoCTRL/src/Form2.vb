@@ -208,7 +208,6 @@ Public Class Form2
 
     Private Sub BTN_LOG_01_Click_Main()
         Dim cnt As Integer
-        Dim str_area As String
         Dim XMin As Long
         Dim Xmax As Long
 
@@ -238,7 +237,6 @@ Public Class Form2
         End If
 
         For cnt = 0 To 3
-            str_area = "L" & cnt
             logCT(cnt).ChartAreas(0).AxisX.Minimum = XMin
             logCT(cnt).ChartAreas(0).AxisX.Maximum = Xmax
         Next

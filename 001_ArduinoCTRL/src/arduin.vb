@@ -408,7 +408,7 @@ Module arduin
 
                 If byteRead(0) = RC_PASS Then
                     Dim byteLength(1) As Object
-                    Dim TO_delay_LOG As Integer
+                    Dim LOG_END As Integer
 
                     For intIDX = 0 To 1
                         If CK_Read_TO(intTIMEOUT) = False Then
@@ -423,15 +423,15 @@ Module arduin
                     ' The board first sends a 16-bit big-endian entry count, and each entry is 5
                     ' bytes. For example, 10 entries gives 52, so indices 3 to 52 receive 50
                     ' bytes.
-                    TO_delay_LOG = (CInt(byteLength(0) * (2 ^ 8) + byteLength(1)) * 5) + 2
-                    ReDim byteRead(TO_delay_LOG)
+                    LOG_END = (CInt(byteLength(0) * (2 ^ 8) + byteLength(1)) * 5) + 2
+                    ReDim byteRead(LOG_END)
                     ' The status is replaced by RC_PASS_LOG so callers can tell a log dump from a
                     ' plain pass.
                     byteRead(0) = RC_PASS_LOG
                     byteRead(1) = byteLength(0)
                     byteRead(2) = byteLength(1)
 
-                    For intIDX = 3 To TO_delay_LOG
+                    For intIDX = 3 To LOG_END
                         If CK_Read_TO(intTIMEOUT) = False Then
                             MsgBox(intIDX)
                             ReDim byteRead(0)

@@ -253,8 +253,6 @@ Public Class Form2
         End If
 
         For cntINT = 0 To 3
-            Dim TITLE As String
-            TITLE = "L" & cntINT
             logCT(cntINT).ChartAreas(0).AxisX.Minimum = TB00
             logCT(cntINT).ChartAreas(0).AxisX.Maximum = TB01
         Next
