@@ -1,6 +1,6 @@
 Imports System.Text.RegularExpressions
 
-Public Class JobsTests
+Public Class TabTests
     <Fact>
     Public Sub ConsoleCommandsOfEveryModePrintTheirAnswers()
         Using rig As New Rig()

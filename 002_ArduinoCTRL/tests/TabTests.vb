@@ -1,4 +1,4 @@
-Public Class JobsTests
+Public Class TabTests
     <Fact>
     Public Sub ConsoleCommandsOfEveryModePrintTheirAnswers()
         Using rig As New Rig("--board teensy --i2c 50,51")
